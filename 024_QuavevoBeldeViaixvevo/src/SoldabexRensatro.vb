@@ -1,0 +1,6 @@
+''' <summary>
+''' Editor window; all setup, including YASH keywords, lives in the designer partial.
+''' </summary>
+Public Class SoldabexRensatro
+
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class hs_Index
+
+End Class
