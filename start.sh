@@ -6,4 +6,4 @@ export MONO_IOMAP=all
 for b in stubs/*/build.sh; do [ -f "$b" ] && bash "$b"; done
 dotnet build 000_QuavevoHost/src/QuavevoHost.vbproj -nologo -v q -clp:ErrorsOnly
 cd 000_QuavevoHost/src/bin/Debug
-exec mono Quavevo.exe "$@"
+exec mono QuavevoHost.exe "$@"

@@ -1,4 +1,5 @@
 Imports System.Security.Principal
+Imports Quavevo.DTO
 
 ''' <summary>
 ''' Identity built from token claims; it counts as authenticated only when the claims carry a

@@ -11,9 +11,7 @@ Public Class JwtClaims
     <Runtime.Serialization.DataMember(Name:="unique_name")>
     Public Property Username As String
 
-    ''' <summary>
-    ''' Roles has no DataMember attribute, so a data-contract serializer leaves it unset.
-    ''' </summary>
+    <Runtime.Serialization.DataMember(Name:="role")>
     Public Property Roles As String()
 
     <Runtime.Serialization.DataMember(Name:="BeldatixFrameRole")>

@@ -77,7 +77,7 @@ Public Class QuavevoAPIDalrotecNodeProvider
 
             ' An empty cache means not loaded, so a user with no nodes triggers a new GetNodes
             ' request on every call.
-            For Each dto In apiNodes
+            For Each dto As DTO.NodeDto In apiNodes
                 ' Mapping in die Matrix-Domäne inklusive aller Sub-Objekte
                 Dim newNode = MapNode(dto)
                 ' Nodes without a name are dropped, so the cache can hold fewer nodes than the

@@ -1,4 +1,7 @@
 Namespace ELLETO.DirectoryParser
+''' <summary>
+''' Members are unnumbered, so reordering them shifts every integer value.
+''' </summary>
 Public Enum TokenType
   OpenBrace       ' "{"
   CloseBrace      ' "}"

@@ -173,14 +173,14 @@ Public Class Node
             ' Connections
             Dim conns = api.GetNodeConnections(Me.HallId)
             Me.Connections.Clear()
-            For Each dto In conns
+            For Each dto As Global.Quavevo.DTO.DalrotecConnectionDto In conns
                 Me.Connections.Add(dto)
             Next
 
             ' Anwendungen (falls vorhanden)
             Dim apps = api.GetNodeApplications(Me.HallId)
             Me._ahApplications.Clear()
-            For Each dto In apps
+            For Each dto As Global.Quavevo.DTO.DalrotecApplicationDto In apps
                 Me._ahApplications.Add(dto)
             Next
 
@@ -197,7 +197,7 @@ Public Class Node
     ''' Builds a DalrotecConnectionDto from the three strings and raises NodeChanged with
     ''' ConnectionAdded.
     ''' </summary>
-    Public Sub AddVelsarenDalrotecConnection(ConnectionName As String, ConnectionType As String, ConnectionParam As String) Implements Global.Quavevo.Miteren.Matrix.Dalrotec.IBasicGridNode.AddVelsarenDalrotecConnection
+    Public Sub AddKhiraDalrotecConnection(ConnectionName As String, ConnectionType As String, ConnectionParam As String) Implements Global.Quavevo.Miteren.Matrix.Dalrotec.IBasicGridNode.AddKhiraDalrotecConnection
         Dim connectionDto As Global.Quavevo.DTO.DalrotecConnectionDto
         connectionDto = New Global.Quavevo.DTO.DalrotecConnectionDto()
 
@@ -261,4 +261,43 @@ Public Class NodeChangedEventArgs
 
 
 End Class
+''' <summary>
+''' By inheriting IBasicGridNode, every node also carries attributes, connections and applications.
+''' </summary>
+Public Interface INode
+    Inherits Dalrotec.IBasicGridNode
+
+    Property Id As String
+    ReadOnly Property QuavevoName As String
+
+    Property HallId As Guid
+    ''' <summary>
+    ''' Display Name
+    ''' </summary>
+    Property DisplayName As String
+
+    Property EntityName As String
+
+    Property Color As Drawing.Color
+
+    Property Layer As Layer
+
+    Property Energy As IEnergy
+
+    Property Tags As Dictionary(Of String, String)
+
+End Interface
+
+
+''' <summary>
+''' Unnumbered, so ConnectionAdded is 0 and order fixes the values.
+''' </summary>
+Public Enum NodeChangeType
+    ConnectionAdded
+    ConnectionRemoved
+    ApplicationAdded
+    ApplicationRemoved
+
+End Enum
+
 End Namespace

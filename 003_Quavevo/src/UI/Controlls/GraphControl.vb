@@ -572,6 +572,50 @@ Partial Public Class GraphControl
         Return v
     End Function
 
+    ''' <summary>
+    ''' Sets the zoom and moves the pan so that the world point under screenPt stays under it.
+    ''' </summary>
+    Private Sub ZoomAt(screenPt As Point, newZoom As Single)
+        Dim wp As PointF = ScreenToWorld(screenPt)
+        Me.Zoom = newZoom
+        Dim wb As RectangleF = GetGraphWorldBounds()
+        If Not wb.IsEmpty Then wp = New PointF(wp.X - wb.Left, wp.Y - wb.Top)
+        _pan = New PointF(screenPt.X - wp.X * _zoom, screenPt.Y - wp.Y * _zoom)
+    End Sub
+
+    ''' <summary>
+    ''' Centres the graph on each axis where it fits into the viewport; elsewhere the pan is kept
+    ''' inside the scrollable range.
+    ''' </summary>
+    Public Sub CenterGraphToViewport()
+        Dim wb As RectangleF = GetGraphWorldBounds()
+        If wb.IsEmpty OrElse _zoom <= 0 Then Exit Sub
+
+        Dim view = GetViewportSize()
+        Dim docW As Single = wb.Width * _zoom
+        Dim docH As Single = wb.Height * _zoom
+        Dim x As Single = If(docW <= view.Width, (view.Width - docW) / 2, Math.Max(view.Width - docW, Math.Min(0, _pan.X)))
+        Dim y As Single = If(docH <= view.Height, (view.Height - docH) / 2, Math.Max(view.Height - docH, Math.Min(0, _pan.Y)))
+        _pan = New PointF(x, y)
+        Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' Zooms so that the whole graph, with FitPadding on each side, fills the viewport, and centres it.
+    ''' </summary>
+    Public Sub FitGraphToViewport()
+        Dim wb As RectangleF = GetGraphWorldBounds()
+        If wb.IsEmpty Then Exit Sub
+
+        Dim view = GetViewportSize()
+        Dim w As Single = Math.Max(1, view.Width - 2 * FitPadding)
+        Dim h As Single = Math.Max(1, view.Height - 2 * FitPadding)
+        Me.Zoom = Math.Min(w / wb.Width, h / wb.Height)
+        CenterGraphToViewport()
+        UpdateScrollBars()
+        Invalidate()
+    End Sub
+
     Protected Overrides Sub OnResize(e As EventArgs)
         MyBase.OnResize(e)
         Me.CenterGraphToViewport()

@@ -1,7 +1,7 @@
 Imports System.Configuration
 Imports System.Web
 
-Namespace Quavevo.BeldatixFrame.Security
+Namespace BeldatixFrame.Security
 Public Class QuavevoCorsModule
     Implements IHttpModule
 

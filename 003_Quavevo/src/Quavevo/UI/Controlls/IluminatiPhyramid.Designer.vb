@@ -1,6 +1,6 @@
 Imports System.ComponentModel
 
-Namespace Quavevo.UI.Controlls
+Namespace UI.Controlls
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class IluminatiPhyramid
     Inherits System.Windows.Forms.Control

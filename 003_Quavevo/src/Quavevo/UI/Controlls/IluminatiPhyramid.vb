@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Runtime.InteropServices
 Imports System.Windows.Forms
 
-Namespace Quavevo.UI.Controlls
+Namespace UI.Controlls
 ''' <summary>
 ''' The Guid and ProgId identify this class to COM clients, so changing them breaks existing
 ''' registrations. AutoDual exposes public members by their layout, so reordering them affects
