@@ -5,7 +5,7 @@ Imports Microsoft.SqlServer.Server
 ''' IsByteOrdered lets SQL Server order and index values by comparing their serialized bytes.
 ''' </summary>
 <Serializable()>
-<SqlUserDefinedType(Format.Native, Name:="HDateTime", IsByteOrdered:=True)>
+<SqlUserDefinedType(Format.Native, Name:="HDate", IsByteOrdered:=True)>
 Public Structure HDate
     Implements IEquatable(Of HDate), IComparable(Of HDate)
 

@@ -287,11 +287,19 @@ Public Structure HDateTime
     Public ReadOnly Property AbsoluteUtc As DateTime
         Get
             ' Treats the stored value as wall-clock time in that Windows zone; times skipped by
-            ' the spring change throw ArgumentException, and FindSystemTimeZoneById throws if the
-            ' zone is not installed.
-            Return TimeZoneInfo.ConvertTimeToUtc(AbsoluteDateTime, TimeZoneInfo.FindSystemTimeZoneById("W. Europe Standard Time"))
+            ' the spring change throw ArgumentException.
+            Return TimeZoneInfo.ConvertTimeToUtc(AbsoluteDateTime, WEuropeZone())
         End Get
     End Property
+
+    ' Windows names the zone "W. Europe Standard Time", the IANA database (Linux, Mono) "Europe/Berlin".
+    Private Shared Function WEuropeZone() As TimeZoneInfo
+        Try
+            Return TimeZoneInfo.FindSystemTimeZoneById("W. Europe Standard Time")
+        Catch ex As TimeZoneNotFoundException
+            Return TimeZoneInfo.FindSystemTimeZoneById("Europe/Berlin")
+        End Try
+    End Function
 
     ' Hilfsfunktion: Erstellt ein HDateTime-Objekt aus einem UTC-Zeitpunkt.
     ' Der UTC-Zeitpunkt wird zuerst in die Zeitzone "W. Europe Standard Time" konvertiert
@@ -299,7 +307,7 @@ Public Structure HDateTime
     Public Shared Function FromUtc(utc As DateTime) As HDateTime
         ' ConvertTimeFromUtc throws ArgumentException for a Local-kind input; the stored result is
         ' wall-clock time in that zone.
-        Dim localDateTime As DateTime = TimeZoneInfo.ConvertTimeFromUtc(utc, TimeZoneInfo.FindSystemTimeZoneById("W. Europe Standard Time"))
+        Dim localDateTime As DateTime = TimeZoneInfo.ConvertTimeFromUtc(utc, WEuropeZone())
         Dim converted = New HDateTime(localDateTime)
         Return converted
     End Function

@@ -104,11 +104,13 @@ Public Class ValrebexQuavevoAPI
                 Dim claims = Utility.UnserializeStructObject(Of JwtClaims)(GetJwtPayload(response.AccessToken))
                 Dim identity As New QuavevoIdentity(claims, response.AccessToken)
                 Dim principal As New QuavevoPrincipal(identity)
-                ' SetThreadPrincipal may set the default principal only once per AppDomain. A
-                ' second call throws PolicyException, which the Catch below reports as a failed
-                ' login.
+                ' SetThreadPrincipal may set the default principal only once per AppDomain; a
+                ' later login keeps the first default and replaces the thread's principal.
                 Thread.CurrentPrincipal = principal
-                AppDomain.CurrentDomain.SetThreadPrincipal(principal)
+                Try
+                    AppDomain.CurrentDomain.SetThreadPrincipal(principal)
+                Catch ex As Security.Policy.PolicyException
+                End Try
                 ' Session decodes the token that was just stored, so Username comes from its
                 ' unique_name claim.
                 RaiseEvent LoginStatusChanged(Me, New LoginStatusEventArgs(True, Session.Username))

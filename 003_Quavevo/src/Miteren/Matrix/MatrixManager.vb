@@ -31,6 +31,8 @@ Public Class MatrixManager
         'Initialize all nodes and their connections!
         Dim nodes As IEnumerable(Of NodeDto) = api.GetNodes
         Dim connections As IEnumerable(Of DalrotecConnectionDto)
+        ' Edges name their nodes by hall address; this maps it to the node id used here.
+        Dim idByHall As New Dictionary(Of Guid, String)
 
         For Each nodeDto As NodeDto In nodes
             Dim nodeHive As Integer = nodeDto.Id
@@ -49,12 +51,13 @@ Public Class MatrixManager
 
             ' Goes through AddNode below, which rejects duplicate ids.
             Me.AddNode(n)
+            idByHall(n.HallId) = n.Id
         Next nodeDto
 
         Dim _Edges As IEnumerable(Of EdgeDto) = api.GetEdges
         For Each edge As EdgeDto In _Edges
             ' The edge type becomes the label; an id not loaded above throws.
-            Connect(edge.SourceNodeId.ToString, edge.TargetNodeId.ToString, edge.EdgeType)
+            Connect(idByHall(edge.SourceNodeId), idByHall(edge.TargetNodeId), edge.EdgeType)
         Next edge
 
     End Sub

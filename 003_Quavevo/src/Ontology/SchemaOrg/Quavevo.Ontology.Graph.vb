@@ -40,7 +40,8 @@ Namespace Ontology.SchemaOrg
 
         Public Function ToJSONLD() As String Implements IToJSONLD.ToJSONLD
             ' Using the runtime type includes members of any subclass of Graph.
-            Dim ser = New DataContractJsonSerializer(Me.GetType())
+            ' The items' own types are handed over as known types, since Items holds subclasses of Thing.
+            Dim ser = New DataContractJsonSerializer(Me.GetType(), Items.Where(Function(i) i IsNot Nothing).Select(Function(i) i.GetType()).Distinct())
             Using ms = New MemoryStream()
                 ser.WriteObject(ms, Me)
                 ' DataContractJsonSerializer writes UTF-8. It also escapes "/" as "\/", so the
