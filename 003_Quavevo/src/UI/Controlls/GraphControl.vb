@@ -12,7 +12,7 @@ Partial Public Class GraphControl
     ''' _zoom and the world-bounds offset.
     ''' </summary>
     Private _graph As Graph
-    Private _zoom As Single
+    Private _zoom As Single = 1.0F
     Private _pan As PointF
 
     Private _dragNode As GraphNode
@@ -31,9 +31,9 @@ Partial Public Class GraphControl
 #End Region
 
 #Region "M1 - WF Parameter"
-    Public Property FitPadding As Integer
-    Public Property MinZoom As Single
-    Public Property MaxZoom As Single
+    Public Property FitPadding As Integer = 20
+    Public Property MinZoom As Single = 0.1F
+    Public Property MaxZoom As Single = 10.0F
 #End Region
 
 #Region "M2 - PROPERTIES Grpah Model"
@@ -101,13 +101,13 @@ Partial Public Class GraphControl
         Dim wb As RectangleF = GetGraphWorldBounds()
 
         g.ResetTransform()
-        g.TranslateTransform(_pan.X, _pan.Y, MatrixOrder.Append)
-        g.ScaleTransform(_zoom, _zoom, MatrixOrder.Append)
-
         ' Empty bounds means no graph or no nodes, and then no offset is applied.
         If Not wb.IsEmpty Then
             g.TranslateTransform(-wb.Left, -wb.Top, MatrixOrder.Append)
         End If
+        ' The inverse of ScreenToWorld: world offset, then zoom, then the pan in screen pixels.
+        g.ScaleTransform(_zoom, _zoom, MatrixOrder.Append)
+        g.TranslateTransform(_pan.X, _pan.Y, MatrixOrder.Append)
     End Sub
 #End Region
 
@@ -326,6 +326,61 @@ Partial Public Class GraphControl
 #End Region
 
 #Region "M7.2 - Mouse Hadling"
+
+    Public Sub New()
+        InitializeComponent()
+        Controls.Add(HScrollBar)
+        Controls.Add(VScrollBar)
+        _timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Left button on a node starts dragging it; the middle button starts panning.
+    ''' </summary>
+    Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+        MyBase.OnMouseDown(e)
+
+        If e.Button = MouseButtons.Left Then
+            _dragNode = HitTestNode(e.Location)
+            If _dragNode IsNot Nothing Then
+                Dim wp = ScreenToWorld(e.Location)
+                _dragOffset = New Point(_dragNode.Position.X - CInt(wp.X), _dragNode.Position.Y - CInt(wp.Y))
+            End If
+        ElseIf e.Button = MouseButtons.Middle Then
+            _panning = True
+            _lastMouse = e.Location
+            Cursor = Cursors.SizeAll
+        End If
+    End Sub
+
+    Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
+        MyBase.OnMouseMove(e)
+
+        If _dragNode IsNot Nothing Then
+            Dim wp = ScreenToWorld(e.Location)
+            _dragNode.Position = New Point(CInt(wp.X) + _dragOffset.X, CInt(wp.Y) + _dragOffset.Y)
+            Invalidate()
+        ElseIf _panning Then
+            _pan = New PointF(_pan.X + e.X - _lastMouse.X, _pan.Y + e.Y - _lastMouse.Y)
+            _lastMouse = e.Location
+            Invalidate()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A scroll bar moved by the user sets the pan; values written by UpdateScrollBars are skipped.
+    ''' </summary>
+    Private Sub HScrollBar_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar.Scroll
+        If _syncScroll Then Exit Sub
+        _pan = New PointF(-e.NewValue, _pan.Y)
+        Invalidate()
+    End Sub
+
+    Private Sub VScrollBar_Scroll(sender As Object, e As ScrollEventArgs) Handles VScrollBar.Scroll
+        If _syncScroll Then Exit Sub
+        _pan = New PointF(_pan.X, -e.NewValue)
+        Invalidate()
+    End Sub
 
     Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
         MyBase.OnMouseUp(e)
