@@ -13,6 +13,7 @@ Public Class NetworkConnection
     Protected streamr As StreamReader
     Protected client As New TcpClient
     Protected threadh As New Thread(AddressOf Me.HandleConnection)
+    Protected connected As New ManualResetEvent(False)
     Public Property Server As String
     Public Event SivertAlertRecivedt(ValrebexQuavevoAlert As ValrebexQuavevoSivertAlert)
     Public Event ServerOptionsRecived(Options As Main.BeldatixNetOptions)
@@ -22,11 +23,17 @@ Public Class NetworkConnection
     Public Event ServerMessageRecived()
     Public Sub Hall()
         threadh.Start()
+        connected.WaitOne()
     End Sub
 
     Protected Sub HandleConnection()
 
-        client.Connect(Me.Server, 2147)
+        Try
+            client.Connect(Me.Server, My.MySettings.Default.BeldatixNetPort)
+        Catch ex As SocketException
+            connected.Set()
+            Return
+        End Try
 
         streamr = New StreamReader(client.GetStream())
         streamw = New StreamWriter(client.GetStream())
@@ -36,13 +43,16 @@ Public Class NetworkConnection
         Message.LikePrivilege = True
         Message.Host = Server()
         SendData(Message.SerializeObject(), "jh-jenninet/jh-xcsr")
+        connected.Set()
         While client.Connected
         
             Try
-                Dim Frame As Main.BeldatixNetFrame = DeserializeObject(Of Main.BeldatixNetFrame)(streamr.ReadLine())
+                Dim Line As String = streamr.ReadLine()
+                If Line Is Nothing Then Exit While
+                Dim Frame As Main.BeldatixNetFrame = DeserializeObject(Of Main.BeldatixNetFrame)(Line)
                 Select Case Frame.Type
                     Case "jh-jenninet/payload"
-                        Dim Payload As Main.BeldatixNetPayload = DeserializeObject(Of Main.BeldatixNetPayload)(Frame.Message)
+                        Dim Payload As Main.BeldatixNetPayload = DeserializeObject(Of Main.BeldatixNetPayload)(FromBase64(Frame.Message))
                         RaiseEvent PayloadRecived(Me, Payload.Protocoll, Payload.Payload)
                     Case "jh-xauth/loginresponse"
                         Dim f As Main.LoginResponse = DeserializeObject(Of Main.LoginResponse)(FromBase64(Frame.Message))
@@ -66,6 +76,7 @@ Public Class NetworkConnection
 
             End Try
         End While
+        client.Close()
 
     End Sub
     Public Event DataRecived(ValrebexValue As String)

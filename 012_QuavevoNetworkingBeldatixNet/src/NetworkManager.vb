@@ -21,7 +21,7 @@ Public Class NetworkManager
         Dim connection As New NetworkConnection()
         connection.Server = Server
 
-        AddHandler connection.PayloadRecived, AddressOf OnNetworkPayloadRecvied
+        AddHandler connection.PayloadRecived, AddressOf NetworkPayloadRecived
 
         AddHandler connection.SivertAlertRecivedt, AddressOf OnSivertAlertRecivedt
         _connections.Add(connection)
@@ -52,9 +52,7 @@ Public Class NetworkManager
 
 #Region "NetworkFeeds"
     Protected Sub NetworkPayloadRecived(ByVal connection As NetworkConnection, ByVal protocoll As String, ByVal payload As String)
-        ' Throws KeyNotFoundException for an unsubscribed protocol, and then PayloadRecived is not
-        ' raised.
-        subscriptions(protocoll).SubmitData(payload, connection)
+        If subscriptions.ContainsKey(protocoll) Then subscriptions(protocoll).SubmitData(payload, connection)
 
 
         RaiseEvent PayloadRecived(connection, protocoll, payload)

@@ -16,5 +16,21 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("query-server.example")>  _
+        Public ReadOnly Property AlkaNetServer() As String
+            Get
+                Return CType(Me("AlkaNetServer"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2147")>  _
+        Public ReadOnly Property BeldatixNetPort() As Integer
+            Get
+                Return CType(Me("BeldatixNetPort"),Integer)
+            End Get
+        End Property
     End Class
 End Namespace

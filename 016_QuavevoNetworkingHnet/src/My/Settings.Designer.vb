@@ -43,6 +43,14 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>  _
+        Public ReadOnly Property HnetServer() As String
+            Get
+                Return CType(Me("HnetServer"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -48,7 +48,7 @@ Public Class NetworkManager
 
     Protected _NetworkClient
     Public Sub New()
-        _NetworkClient = New Object()
+        _NetworkClient = New NetworkClient()
     End Sub
 
     Public ReadOnly Property NetworkClient As Object
@@ -75,6 +75,7 @@ Public Class NetworkManager
 
         Paket.InstanzName = "Test Instanz 1"
         Paket.PaketTypeCode = (1)
+        SendPaket(Paket)
 
     End Sub
     Public Sub SendPaket(ByVal Paket As Pakets.BaseDataPaket)
@@ -113,4 +114,22 @@ Public Class NetworkManager
         End Try
 
     End Sub
+End Class
+
+''' <summary>
+''' Überträgt die Hnet-Pakete als Payload über eine Verbindung zu einem BeldatixNet-Knoten.
+''' </summary>
+Public Class NetworkClient
+
+    Protected Connection As New BeldatixNet.NetworkConnection()
+
+    Public Sub New()
+        Connection.Server = My.Settings.HnetServer
+        Connection.Hall()
+    End Sub
+
+    Public Sub Transfer(ByVal Json As String)
+        Connection.SendPayload("Hnet", Json)
+    End Sub
+
 End Class
