@@ -32,7 +32,7 @@ public class WebSiteAnalyss : Hbase
         {
             case InputMode.Download:
                 {
-                    Text = QuavevoToolset.QuavevoToolset.DownloadWebpage(Input);
+                    Text = QuavevoToolset.DownloadWebpage(Input);
                     break;
                 }
 
@@ -47,11 +47,13 @@ public class WebSiteAnalyss : Hbase
         {
             // This doctype line is removed before parsing; XDocument.Parse would otherwise reject
             // it.
-            if (Text.Contains(Conversions.ToString(QuavevoToolset.QuavevoToolset.DocTypePublicHTML40)))
+            if (Text.Contains(Conversions.ToString(QuavevoToolset.DocTypePublicHTML40)))
             {
-                Text = Text.Replace(Conversions.ToString(QuavevoToolset.QuavevoToolset.DocTypePublicHTML40), string.Empty);
+                Text = Text.Replace(Conversions.ToString(QuavevoToolset.DocTypePublicHTML40), string.Empty);
             }
             var Xml = XDocument.Parse(Text);
+            // XHTML declares a default namespace; names are matched by their local part.
+            foreach (var Element in Xml.Descendants()) Element.Name = Element.Name.LocalName;
             WebSite website = default(WebSite);
             WebSiteHeader header = default(WebSiteHeader);
 
@@ -59,16 +61,15 @@ public class WebSiteAnalyss : Hbase
             var Tags = new List<WebSiteTag>();
             var MetaLinks = new List<WebSiteMetaLink>();
 
-            // Title and base are read only from the first head under a root html element with no
-            // namespace; a page without them throws and ends in the general error branch.
+            // Title and base are read only from the first head under the root html element; a
+            // page without a title throws and ends in the general error branch, one without a
+            // base gets a null Base.
             header.Title = Xml.Elements(XName.Get("html", "")).Elements(XName.Get("head", "")).ElementAtOrDefault(0).Elements(XName.Get("title", "")).ElementAtOrDefault(0).Value;
 
             // The explicit string cast turns a missing href attribute into null rather than an
             // error.
-            header.Base = (string)Xml.Elements(XName.Get("html", "")).Elements(XName.Get("head", "")).ElementAtOrDefault(0).Elements(XName.Get("base", "")).ElementAtOrDefault(0).Attribute(XName.Get("href", ""));
+            header.Base = (string)Xml.Elements(XName.Get("html", "")).Elements(XName.Get("head", "")).ElementAtOrDefault(0).Elements(XName.Get("base", "")).ElementAtOrDefault(0)?.Attribute(XName.Get("href", ""));
 
-            // Element names are matched without namespace, so an XHTML page declaring a default
-            // namespace yields no scripts, tags or links.
             foreach (var Element in Xml.Elements(XName.Get("html", "")).Elements(XName.Get("head", "")).ElementAtOrDefault(0).Elements((XName)"script"))
             {
                 var Script = default(WebSiteScript);
