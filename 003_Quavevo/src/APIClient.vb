@@ -9,7 +9,7 @@ Imports System.IO
 ''' calling thread.
 ''' </summary>
 Public Class APIClient
-    Private Const _baseUrl As String = "https://api.quavevo.example/v1"
+    Private ReadOnly _baseUrl As String = My.Settings.ApiBaseAddress
     Public ReadOnly Property Token As String
         Get
             ' Any exception, a principal that is not a QuavevoPrincipal, or an identity that

@@ -52,6 +52,15 @@ Namespace My
                 Return CType(Me("GraphBaseAddress"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://api.quavevo.example/v1")>  _
+        Public ReadOnly Property ApiBaseAddress() As String
+            Get
+                Return CType(Me("ApiBaseAddress"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
