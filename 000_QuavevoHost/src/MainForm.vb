@@ -22,6 +22,7 @@ Public Class MainForm
         Text = "Quavevo"
         IsMdiContainer = True
         Size = New Size(1200, 850)
+        MainMenu.LayoutStyle = ToolStripLayoutStyle.Flow
         MainMenuStrip = MainMenu
         Controls.Add(MainMenu)
         Controller = New QuavevoController(My.Application.Info.DirectoryPath)
@@ -62,8 +63,9 @@ Public Class MainForm
         Return item
     End Function
 
-    Public Sub AddScreen(part As String, name As String, create As Func(Of Form))
-        AddItem(part, name, Sub() ShowScreen(create()))
+    ''' <summary>asChild: a dialog-style form that is made to run as an MDI child (it reads its MdiParent).</summary>
+    Public Sub AddScreen(part As String, name As String, create As Func(Of Form), Optional asChild As Boolean = False)
+        AddItem(part, name, Sub() ShowScreen(create(), asChild))
     End Sub
 
     ''' <summary>A control or user control is shown docked in a plain MDI child.</summary>
@@ -78,9 +80,9 @@ Public Class MainForm
     End Sub
 
     ''' <summary>Shows a screen as an MDI child, or a dialog-style form as the dialog it is.</summary>
-    Public Sub ShowScreen(f As Form)
+    Public Sub ShowScreen(f As Form, Optional asChild As Boolean = False)
         If f Is Nothing Then Return
-        If f.FormBorderStyle = FormBorderStyle.FixedDialog Then
+        If f.FormBorderStyle = FormBorderStyle.FixedDialog AndAlso Not asChild Then
             f.ShowDialog(Me)
             Return
         End If

@@ -4,6 +4,8 @@ Partial Public Class MainForm
         AddControl("003 Quavevo", "GraphControl", Function() New Quavevo.UI.Controlls.GraphControl With {.Graph = TreeOfLifeGraph()})
         AddControl("003 Quavevo", "DoppelHelix", Function() New Quavevo.UI.Controlls.DoppelHelix)
         AddControl("003 Quavevo", "IluminatiPhyramid", Function() New Quavevo.UI.Controlls.IluminatiPhyramid)
+        AddScreen("004 Valrebex Weldedex", "Weldedex", Function() New Quavevo.Valrebex.Weldedex.WeldedexWindow, True)
+        AddScreen("004 Valrebex Weldedex", "Neue Verhaltensanalyse", Function() New Quavevo.Valrebex.Weldedex.Verhaltensanalyse_NewEntry, True)
         AddScreen("001 BeldeVia", "Velvevia Controll Therminal", Function() New Quavevo.BeldeVia.controll_frame)
         AddScreen("001 BeldeVia", "Send Message", Function() New Quavevo.BeldeVia.sendmessage)
         AddScreen("001 BeldeVia", "Dialog2", Function() New Quavevo.BeldeVia.Dialog2)
@@ -32,6 +34,13 @@ Partial Public Class MainForm
                                                      Return If(file Is Nothing, Nothing, New Quavevo.Tortevan.MG4E.Loader.TorteVan_MG4E_Loader(file))
                                                  End Function)
         AddControl("021 Office ObvoVia", "jhWebAdmin", Function() New Quavevo.Office.ObvoVia.jhWebAdmin)
+        AddScreen("008 Valrebex UI", "Quavevo Main Controll Programm", Function() New Quavevo.Valrebex.UI.ValrebexQuavevoCX1Main)
+        AddScreen("024 ixvevo", "SoldabexRensatro", Function() New Quavevo.BeldeVia.ixvevo.SoldabexRensatro)
+        AddScreen("024 ixvevo", "EntryScore", Function() New Quavevo.BeldeVia.ixvevo.Higscore.EntryScore)
+        AddScreen("024 ixvevo", "Form1 (netstat)", Function() New Quavevo.BeldeVia.ixvevo.GUI.Forms.Form1)
+        AddScreen("024 ixvevo", "Form2", Function() New Quavevo.BeldeVia.ixvevo.GUI.Forms.Form2)
+        AddScreen("024 ixvevo", "lo1", Function() New Quavevo.BeldeVia.ixvevo.lo1)
+        AddScreen("024 ixvevo", "HeadMime", Function() New Quavevo.BeldeVia.ixvevo.HeadMime)
     End Sub
 
     ''' <summary>The tree of life of 003's Kabbala module as a graph for the GraphControl.</summary>

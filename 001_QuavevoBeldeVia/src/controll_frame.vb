@@ -51,10 +51,10 @@ Public Class controll_frame
             End Try
         End If        
         ' This runs on the UI thread, so the code below may touch the controls directly. The key
-        ' press is not suppressed, so the box still gets its line break after the handler has
-        ' cleared it. The next command then arrives after a leading empty line, which the
-        ' empty-line branch absorbs.
+        ' press is suppressed, so no line break is left in the box after the handler has
+        ' cleared it, and config text after "kjp : declare" is still in the box when it is read.
         If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
             AktiveTherminal(True)
         End If
     End Sub
@@ -102,10 +102,9 @@ Public Class controll_frame
                         Else
                             ' Routine Anfaruf
                             Try
-                                ' The initialiser sets this back to 0 for every line, so a value
-                                ' set while one line is handled does not carry over to the next
-                                ' line.
-                                Dim index As Integer = 0
+                                ' Static keeps the value from one line and one Enter to the next,
+                                ' so the lines after "kjp : declare" are stored as config text.
+                                Static index As Integer = 0
                                 ' The whole line is compared. Extra spaces before or after a
                                 ' command send it to Case Else and the XML lookup.
                                 Select Case Line

@@ -111,6 +111,29 @@ Partial Public Class ValrebexQuavevoMatrix
         BeldatixQuavevoMyInitialize()
     End Sub
 
+    ''' <summary>
+    ''' Richtet alles ein, was der Tick liest: Fläche, ein Tropfen je Spalte, zwei gleich große
+    ''' Bitmaps (jhImage zeigt die beschreibbare), Pinsel, Schrift, Zeichenmaße und das Intervall.
+    ''' </summary>
+    Protected Sub BeldatixQuavevoMyInitialize()
+        Dim pixelWidth As Integer = Math.Max(1, CInt(ActualWidth))
+        Dim pixelHeight As Integer = Math.Max(1, CInt(ActualHeight))
+        jhCanvasRect = New Rect(0, 0, pixelWidth, pixelHeight)
+        ' Courier New (WGL4) enthält jedes Zeichen des Satzes, auch das Dreieck.
+        jhTextFontFamily = New System.Windows.Media.FontFamily("Courier New")
+        Call New Typeface(jhTextFontFamily, FontStyles.Normal, FontWeights.Normal, FontStretches.Normal).TryGetGlyphTypeface(jhGlyphTypeface)
+        jhLetterAdvanceWidth = jhGlyphTypeface.AdvanceWidths(jhGlyphTypeface.CharacterToGlyphMap(AscW(GetBeldatixQuavevoMatrixGlyphs()(0)))) * jhRenderingEmSize
+        jhLetterAdvanceHeight = jhGlyphTypeface.Height * jhRenderingEmSize
+        jhBaselineOrigin = New Point(0, jhGlyphTypeface.Baseline * jhRenderingEmSize)
+        jhDrops = New Integer(Math.Max(1, CInt(Math.Floor(pixelWidth / jhLetterAdvanceWidth))) - 1) {}
+        jhRenderTargetBitmap = New RenderTargetBitmap(pixelWidth, pixelHeight, 96, 96, PixelFormats.Pbgra32)
+        jhWriteableBitmap = New WriteableBitmap(pixelWidth, pixelHeight, 96, 96, PixelFormats.Pbgra32, Nothing)
+        jhImage.Source = jhWriteableBitmap
+        jhBackgroundBrush = New SolidColorBrush(Colors.Black) With {.Opacity = jhBackgroundBrushOpacity}
+        If jhTextBrush Is Nothing Then jhTextBrush = Brushes.Lime
+        jhDispatcherTimer.Interval = 1000 / jhFramePerSecond
+    End Sub
+
     Private Function BeldatixBeldatixRenderDrops() As DrawingVisual
         Dim drawingVisual As DrawingVisual = New DrawingVisual
         Dim drawingContext As DrawingContext = drawingVisual.RenderOpen()

@@ -74,8 +74,8 @@ Public Class ValrebexQuavevoFileComponent
             If _do Then
                 ' Disposing the container also disposes every page that was added to it.
                 components.Dispose()
-                File.Close()
-                File.Dispose()
+                File?.Close()
+                File?.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)
@@ -119,7 +119,7 @@ Public Class ValrebexQuavevoFileComponent
             SyncLock j.SyncRoot
 
                 j.File = New FileStream(FileName, FileMode.OpenOrCreate, FileAccess.ReadWrite)
-                ' Parse disposes its BinaryReader, which also closes this stream.
+                ' Parse leaves this stream open, so the component can save and serve it later.
                 j.Parse()
                 ' The loaded pages become the first undo snapshot. InitialState gets its own copy,
                 ' so later edits and undo steps cannot alter it.
@@ -196,9 +196,9 @@ Public Class ValrebexQuavevoFileComponent
                 '//Nächster offset
                 offset = offset + p.Length
             Next
-            ' Disposing the BinaryWriter also closes File, so the stream is no longer open after
-            ' saving.
-            Using writer As New BinaryWriter(File)
+            ' The whole file is rewritten, and File stays open after saving.
+            File.SetLength(0)
+            Using writer As New BinaryWriter(File, System.Text.Encoding.UTF8, True)
                 '//Metadaten
                 writer.Write(headermagic)
                 writer.Write(ValrebexQuavevoTypeIdentifire)
@@ -247,7 +247,7 @@ Public Class ValrebexQuavevoFileComponent
             Dim details As New List(Of HeaderEntry)
 
             '//Handle offnen und dann lesen
-            Using reader As New BinaryReader(File)
+            Using reader As New BinaryReader(File, System.Text.Encoding.UTF8, True)
 
                 '//Sind die Daten korrekt?
                 '//Kann das <b>magic</b> Byte-array in das Encoding umgewandelt werden?
@@ -276,6 +276,8 @@ Public Class ValrebexQuavevoFileComponent
                         Dim offset As Integer = reader.ReadInt32
                         Dim length As Integer = reader.ReadInt32
                         details.Add(New HeaderEntry With {.Name = s, .Type = typeid, .Offset = offset, .Length = length})
+                        ' The last entry's page ends the data block, which ends the file.
+                        If File.Length - File.Position = CLng(offset) + length Then Exit Do
                     Catch ex As EndOfStreamException
                         Exit Do
                     End Try
@@ -367,7 +369,8 @@ Public Class ValrebexQuavevoFileComponent
             Dim get_current_page As ValrebexQuavevoWhitePage = Pages.FirstOrDefault(Function(p) p.Key = key)
             If get_current_page IsNot Nothing Then
                 '//Gibt es eine Page?
-                Me.UpdateOrAddWhitePage(get_current_page)
+                get_current_page.Type = ValrebexQuavevoEntityType.Text
+                get_current_page.Data = System.Text.Encoding.UTF8.GetBytes(data).ToList
             Else
                 '//Keine Page gefunden (Es gibt noch keine Page mit diesem Key)
                 '//Erstelle eine Neue Page
@@ -386,7 +389,8 @@ Public Class ValrebexQuavevoFileComponent
             Dim get_current_page As ValrebexQuavevoWhitePage = Pages.FirstOrDefault(Function(p) p.Key = key)
             If get_current_page IsNot Nothing Then
                 '//Gibt es eine Page?
-                Me.UpdateOrAddWhitePage(get_current_page)
+                get_current_page.Type = ValrebexQuavevoEntityType.Image
+                get_current_page.Data = DirectCast(New WhitePageImage With {.Data = data}, ValrebexQuavevoWhitePage).Data
             Else
                 '//Keine Page gefunden (Es gibt noch keine Page mit diesem Key)
                 '//Erstelle eine Neue Page
@@ -567,12 +571,7 @@ Public Class ValrebexQuavevoFileComponent
                     File.Position = 0
                     If webcontext.Response.IsClientConnected Then
                         webcontext.Response.ContentType = "jnniferquavevo/jh"
-                        Using sw As New StreamWriter(webcontext.Response.OutputStream)
-                            Using sr As New StreamReader(File)
-                                sw.Write(sr.ReadToEnd)
-                                sw.Flush()
-                            End Using
-                        End Using
+                        File.CopyTo(webcontext.Response.OutputStream)
                         ' Response.End ends the request by throwing ThreadAbortException; the
                         ' Finally block still runs.
                         webcontext.Response.End()

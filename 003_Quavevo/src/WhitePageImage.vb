@@ -12,16 +12,13 @@ Public Class WhitePageImage
             container.Add(Me)
         End If
 
-        ' Only the container constructor sets Type to Image. The parameterless constructor leaves
-        ' Type at its default value.
-        Type = ValrebexQuavevoEntityType.Image
-        Type = ValrebexQuavevoEntityType.Image
     End Sub
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         MyBase.New()
         Me.InitializeComponent()
         '//Nichts anderes
+        Type = ValrebexQuavevoEntityType.Image
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> _

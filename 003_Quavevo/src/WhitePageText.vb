@@ -12,16 +12,13 @@ Public Class WhitePageText
             container.Add(Me)
         End If
 
-        ' Only the container constructor sets Type to Text. The parameterless constructor, which
-        ' the file component uses, leaves Type at its default value.
-        Type = ValrebexQuavevoEntityType.Text
-        Type = ValrebexQuavevoEntityType.Text
     End Sub
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         MyBase.New()
         Me.InitializeComponent()
         '//Nichts anderes
+        Type = ValrebexQuavevoEntityType.Text
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> _

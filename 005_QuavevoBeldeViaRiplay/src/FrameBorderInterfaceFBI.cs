@@ -556,8 +556,10 @@ namespace Quavevo.BeldeVia.Riplay
                         case "kill holovision":
                             id_master.AppendText("*Serach Holovision System");
                             // Positions the status label at the first occurrence of the typed
-                            // command text inside the master box.
-                            id_visualChancher.Location = id_master.GetPositionFromCharIndex(id_master.Text.IndexOf(command));
+                            // command text inside the master box; not found gives Point.Empty, as
+                            // on Windows (Mono throws for -1).
+                            int found = id_master.Text.IndexOf(command);
+                            id_visualChancher.Location = found < 0 ? Point.Empty : id_master.GetPositionFromCharIndex(found);
                             id_visualChancher.Visible = true;
                             // The timer is already enabled by the designer, so Start has no
                             // further effect. The label simply becomes visible at whatever step

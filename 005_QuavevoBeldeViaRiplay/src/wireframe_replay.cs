@@ -217,7 +217,17 @@ namespace Quavevo.BeldeVia.Riplay
             [DebuggerNonUserCode()]
             set
             {
+                // WithEvents: the engine's Aktion is handled by WireFrame_Aktion.
+                if (_WireFrame is object)
+                {
+                    _WireFrame.Aktion -= WireFrame_Aktion;
+                }
+
                 _WireFrame = value;
+                if (_WireFrame is object)
+                {
+                    _WireFrame.Aktion += WireFrame_Aktion;
+                }
             }
         }
 

@@ -1256,23 +1256,17 @@ namespace Quavevo.Valrebex.UI {
 
         private void ToolStripButton1_Click(
             object sender, global::System.EventArgs e) {
-            this.TrackBar1.Value = 0;
-            this.TrackBar2.Value = 0;
-            this.TrackBar3.Value = 0;
+            this.UpdateValue(0);
         }
 
         private void ToolStripButton2_Click(
             object sender, global::System.EventArgs e) {
-            this.TrackBar1.Value = 5;
-            this.TrackBar2.Value = 5;
-            this.TrackBar3.Value = 5;
+            this.UpdateValue(5);
         }
 
         private void ToolStripButton3_Click(
             object sender, global::System.EventArgs e) {
-            this.TrackBar1.Value = 10;
-            this.TrackBar2.Value = 10;
-            this.TrackBar3.Value = 10;
+            this.UpdateValue(10);
         }
 
         protected void UpdateValue(int VelveviaValue) {

@@ -34,6 +34,7 @@ namespace Quavevo.Compatiblity.MG4E
 		private Label _Label11;
 		protected string MyFille;
 		private StreamReader _FilleConnector;
+		private string FilleData;
 		protected int Pim;
 		protected int last;
 		protected uint CasLecteryLineCounter;
@@ -790,7 +791,8 @@ namespace Quavevo.Compatiblity.MG4E
 			{
 				FilleConnector = new StreamReader(MyFille);
 				ProgressBar1.Minimum = 0;
-				ProgressBar1.Maximum = global::System.Linq.Enumerable.Count<char>(FilleConnector.ReadToEnd());
+				// The file is read once; the ticks step through FilleData (a second ReadToEnd gives "").
+				ProgressBar1.Maximum = global::System.Linq.Enumerable.Count<char>(FilleData = FilleConnector.ReadToEnd());
 				if (!Timer1.Enabled)
 				{
 					Timer1.Start();
@@ -818,7 +820,7 @@ namespace Quavevo.Compatiblity.MG4E
 					{
 						try
 						{
-							Label1.Text = Conversions.ToString(My.Resources.SestraxData_W1.STX_W1_01[last]);
+							Label1.Text = Conversions.ToString(My.Resources.SestraxData_W1.STX_W1_01[last - 1]);
 						}
 						catch (IndexOutOfRangeException)
 						{
@@ -826,7 +828,7 @@ namespace Quavevo.Compatiblity.MG4E
 					}
 					try
 					{
-						switch (My.Resources.SestraxData_W1.STX_W1_01[last] - 69u)
+						switch (My.Resources.SestraxData_W1.STX_W1_01[last - 1] - 69u)
 						{
 						case '\0':
 						case '\u0001':
@@ -846,7 +848,7 @@ namespace Quavevo.Compatiblity.MG4E
 					}
 					try
 					{
-						DecryptDatexN(My.Resources.SestraxData_W1.STX_W1_01[last]);
+						DecryptDatexN(My.Resources.SestraxData_W1.STX_W1_01[last - 1]);
 					}
 					catch (IndexOutOfRangeException)
 					{
@@ -855,26 +857,26 @@ namespace Quavevo.Compatiblity.MG4E
 			}
 			else
 			{
-				if (last <= global::System.Linq.Enumerable.Count<char>(FilleConnector.ReadToEnd()) && FilleConnector.EndOfStream)
+				if (last < global::System.Linq.Enumerable.Count<char>(FilleData) && FilleConnector.EndOfStream)
 				{
 					last = checked(last + 1);
-					Label11.Text = string.Format("{0}/{1}", global::System.Linq.Enumerable.Count<char>(FilleConnector.ReadToEnd()), last);
+					Label11.Text = string.Format("{0}/{1}", global::System.Linq.Enumerable.Count<char>(FilleData), last);
 					if (ProgressBar1.Value != ProgressBar1.Maximum)
 					{
 						ProgressBar1.Value = checked(last);
 					}
 					lock (Timer1)
 					{
-						string text = FilleConnector.ReadLine();
+						string text = FilleData;
 						if (Operators.CompareString(text, null, false) != 0)
 						{
-							Label1.Text = Conversions.ToString(text[last]);
+							Label1.Text = Conversions.ToString(text[last - 1]);
 						}
 						CasLecteryLineCounter = checked((uint)unchecked(CasLecteryLineCounter + 1L));
 					}
 					try
 					{
-						switch (FilleConnector.ReadToEnd()[last] - 69u)
+						switch (FilleData[last - 1] - 69u)
 						{
 						case '\0':
 						case '\u0001':
@@ -895,7 +897,7 @@ namespace Quavevo.Compatiblity.MG4E
 					}
 					try
 					{
-						DecryptDatexN(FilleConnector.ReadToEnd()[last]);
+						DecryptDatexN(FilleData[last - 1]);
 					}
 					catch (IndexOutOfRangeException ex)
 					{
@@ -988,8 +990,8 @@ namespace Quavevo.Compatiblity.MG4E
 			}
 			else
 			{
-				int num2 = checked((int)Math.Round(1000.0 / global::System.Linq.Enumerable.Count<char>(FilleConnector.ReadToEnd())));
-				if (num2 % (1000.0 / Conversions.ToDouble(FilleConnector.ReadToEnd())) != 0.0)
+				int num2 = checked((int)Math.Round(1000.0 / global::System.Linq.Enumerable.Count<char>(FilleData)));
+				if (num2 % (1000.0 / global::System.Linq.Enumerable.Count<char>(FilleData)) != 0.0)
 				{
 					mod1 = checked(mod1 + 1);
 					Label8.Text = string.Format("0000x{0}", mod1);

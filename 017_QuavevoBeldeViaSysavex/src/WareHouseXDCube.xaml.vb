@@ -191,7 +191,9 @@ Partial Public Class WareHouseXDCube
     End Sub
 
     Sub btnClose_Click()
-
+        ' Schließt das Fenster, in dem das Control steht.
+        Dim host As Window = Window.GetWindow(Me)
+        If host IsNot Nothing Then host.Close()
     End Sub
 
 

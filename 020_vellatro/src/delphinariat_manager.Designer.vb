@@ -308,8 +308,8 @@ Partial Class delphinariat_manager
         '
         'HfsdelphinariatshfsdelphinariatMembersBindingSource
         '
-        Me.HfsdelphinariatshfsdelphinariatMembersBindingSource.DataMember = "ixlano_delphinariats_ixlano_delphinariatMembers"
         Me.HfsdelphinariatshfsdelphinariatMembersBindingSource.DataSource = Me.Ixlano_delphinariatsBindingSource
+        Me.HfsdelphinariatshfsdelphinariatMembersBindingSource.DataMember = "ixlano_delphinariats_ixlano_delphinariatMembers"
         '
         'Label1
         '

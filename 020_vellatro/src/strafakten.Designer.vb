@@ -125,8 +125,8 @@ Partial Class strafakten
         '
         Me.TableAdapterManager.BackupDataSetBeforeUpdate = False
         Me.TableAdapterManager.gov_namesTableAdapter = Me.Gov_namesTableAdapter
-        Me.TableAdapterManager.gov_strafenTableAdapter = Nothing
-        Me.TableAdapterManager.gov_typesTableAdapter = Nothing
+        Me.TableAdapterManager.gov_strafenTableAdapter = Me.Gov_strafenTableAdapter
+        Me.TableAdapterManager.gov_typesTableAdapter = Me.Gov_typesTableAdapter
         Me.TableAdapterManager.UpdateOrder = vellatro.govermant_poepleTableAdapters.TableAdapterManager.UpdateOrderOption.InsertUpdateDelete
         '
         'Gov_namesBindingNavigator
@@ -269,13 +269,14 @@ Partial Class strafakten
         '
         'PictureBox1
         '
-        Me.PictureBox1.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.Gov_namesBindingSource, "Bild", True))
+        Me.PictureBox1.DataBindings.Add(New System.Windows.Forms.Binding("ImageLocation", Me.Gov_namesBindingSource, "Bild", True))
         Me.PictureBox1.Location = New System.Drawing.Point(12, 37)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(130, 104)
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PictureBox1.TabIndex = 7
         Me.PictureBox1.TabStop = False
+        Me.PictureBox1.WaitOnLoad = True
         '
         'TabControl1
         '
@@ -324,8 +325,8 @@ Partial Class strafakten
         '
         'GovnamesgovtypesBindingSource
         '
-        Me.GovnamesgovtypesBindingSource.DataMember = "gov_names_gov_types"
         Me.GovnamesgovtypesBindingSource.DataSource = Me.Gov_namesBindingSource
+        Me.GovnamesgovtypesBindingSource.DataMember = "gov_names_gov_types"
         '
         'Gov_typesTableAdapter
         '
@@ -346,8 +347,8 @@ Partial Class strafakten
         '
         'GovnamesgovstrafenBindingSource
         '
-        Me.GovnamesgovstrafenBindingSource.DataMember = "gov_names_gov_strafen"
         Me.GovnamesgovstrafenBindingSource.DataSource = Me.Gov_namesBindingSource
+        Me.GovnamesgovstrafenBindingSource.DataMember = "gov_names_gov_strafen"
         '
         'Gov_strafenTableAdapter
         '

@@ -36,7 +36,7 @@ Public Class strafakten
 
     ''' <summary>
     ''' Validate and EndEdit commit pending control and row edits before saving; the manager holds
-    ''' only the gov_names adapter.
+    ''' the adapters of gov_names, gov_types and gov_strafen.
     ''' </summary>
     Private Sub Gov_namesBindingNavigatorSaveItem_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Gov_namesBindingNavigatorSaveItem.Click
         Me.Validate()

@@ -3,4 +3,8 @@
 ''' </summary>
 Public Class RedMondMatrixControl
 
+    Private Sub RedMondMatrixControl_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Der Regen läuft erst, wenn er gestartet wird.
+        ValrebexQuavevoMatrix1.Start()
+    End Sub
 End Class

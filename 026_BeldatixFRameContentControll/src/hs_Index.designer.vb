@@ -101,7 +101,7 @@ Partial Public Class hs_Index
                         = false) Then
                 Me.SendPropertyChanging
                 Me._Date = value
-                Me.SendPropertyChanged("[Date]")
+                Me.SendPropertyChanged("Date")
             End If
         End Set
     End Property

@@ -131,14 +131,14 @@ Public Class TorteVan_MG4E_Loader
             Case "r"c
                 xHit2 += 1
                 If xHit2 = 99 Then
-                    xHit2Back1 = xHit2Back2 + 1
-                ElseIf xHit2Back1 = 9 Then
                     xHit2Back1 += 1
-                ElseIf xHit1Back2 = 9 Then
+                ElseIf xHit2Back1 = 9 Then
+                    xHit2Back2 += 1
+                ElseIf xHit2Back2 = 9 Then
                     xHit2Back3 += 1
-                ElseIf xHit1Back3 = 9 Then
+                ElseIf xHit2Back3 = 9 Then
                     xHit2Back4 += 1
-                ElseIf xHit1Back4 = 9 Then
+                ElseIf xHit2Back4 = 9 Then
                     xHit2Back5 += 1
 
                 ElseIf xHit2Back5 = 9 Then

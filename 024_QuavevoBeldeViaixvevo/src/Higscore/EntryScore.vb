@@ -8,7 +8,7 @@ Public Class EntryScore
         Me.ListView1.Columns.Add("Score")
         ' The path is relative, so the table is read from and saved to the current working
         ' directory.
-        cs.Load("test.dat")
+        If IO.File.Exists("test.dat") Then cs.Load("test.dat")
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing

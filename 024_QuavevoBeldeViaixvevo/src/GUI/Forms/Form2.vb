@@ -40,6 +40,12 @@ Public Class Form2
         Frontet()
     End Sub
 
+    ' Legt das Bild an, auf das der Timer zeichnet.
+    Private Sub Frontet()
+        b = New Bitmap(PictureBox1.Width, PictureBox1.Height)
+        g = Graphics.FromImage(b)
+    End Sub
+
 
     Public Sub DrawNext(ByVal h As Integer)
 

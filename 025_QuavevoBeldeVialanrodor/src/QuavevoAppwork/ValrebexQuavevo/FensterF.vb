@@ -19,6 +19,21 @@ Public Class FensterF
     Public zahler As Integer
     Public _bitmap As Bitmap
     Private ran As System.Random
+    ''' <summary>
+    ''' Ein Fenster aus Width × Height Punkten in der Farbe farbe; das Bild liegt gleich bereit.
+    ''' </summary>
+    Public Sub New(ByVal _w As Integer, ByVal _h As Integer, ByVal farbe As Color)
+        Width = _w
+        Height = _h
+        Bounds = New Rectangle(0, 0, _w, _h)
+        ran = New System.Random
+        zahler = _w * _h
+        ReDim pixel(zahler - 1)
+        For i = 0 To zahler - 1
+            pixel(i) = New PointF(i Mod _w, i \ _w, farbe)
+        Next
+        aktualisieren()
+    End Sub
     Public Sub aktualisieren()
         ' The bitmap is one pixel larger each way so a point at X = Width or Y = Height still
         ' fits. Points further out make SetPixel throw.

@@ -73,12 +73,12 @@ Public Class InvokeTranscoode
             Datastream.Add("-")
         Next
         Dim DataStreama As String = String.Empty
-        ' Each entry goes through CDbl. A failed conversion is logged and the loop moves on to the
-        ' next entry.
+        ' Each entry is appended in order. A failure is logged and the loop moves on to the next
+        ' entry.
         For Each Dcode In Datastream
             Try
                 Dim DataValue As String = DataStreama
-                DataValue = CDbl(Dcode)
+                DataStreama = DataValue & Dcode
             Catch ex As Exception
                 My.Application.Log.DefaultFileLogWriter.WriteLine(ex.Message, "QuavevoDecryptionAlgoritmus")
             End Try
@@ -86,7 +86,7 @@ Public Class InvokeTranscoode
         Dim Decodee As String = DataStreama
         ' An exception here is only logged, so the method still returns instead of throwing.
         Try
-            Decodee.Remove(Decodee.Length = -1, 1)
+            Decodee = Decodee.Remove(Decodee.Length - 1, 1)
         Catch ex As Exception
             My.Application.Log.DefaultFileLogWriter.WriteLine(ex.Message, "QuavevoDecryptionAlgoritmus")
         End Try

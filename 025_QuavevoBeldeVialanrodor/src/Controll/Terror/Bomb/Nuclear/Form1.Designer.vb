@@ -177,6 +177,10 @@ Partial Class Form1
         Me.Label2.TabIndex = 0
         Me.Label2.Text = "Elapsed Time:"
         '
+        'Timer1
+        '
+        Me.Timer1.Interval = 1000
+        '
         'piker
         '
         Me.piker.Interval = 50

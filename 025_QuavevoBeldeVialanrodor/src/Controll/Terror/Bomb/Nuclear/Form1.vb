@@ -9,10 +9,8 @@ Public Class Form1
 #Region "Globale Deklaration"
 
     ''' <summary>
-    ''' Countdown text. It is parsed with Date.Parse on every tick and written back with
-    ''' ToLongTimeString, so its form follows the current culture's long time pattern. Hook and
-    ''' Timer2_Tick compare it against literal "hh:mm:ss" strings, which only match when that
-    ''' pattern yields zero-padded 24-hour text.
+    ''' Countdown text. It is parsed with Date.Parse on every tick and written back as "HH:mm:ss",
+    ''' the zero-padded 24-hour form that Hook and Timer2_Tick compare against.
     ''' </summary>
     Protected TimeSpim As String
     ''' <summary>
@@ -85,8 +83,8 @@ Public Class Form1
 #End Region
 
     ''' <summary>
-    ''' Timer1 has no Interval set in the designer, so it keeps the Windows Forms default of 100 ms.
-    ''' Every tick still removes one second from the countdown.
+    ''' Timer1 ticks once a second (Interval 1000 in the designer); every tick removes one second
+    ''' from the countdown.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If False Then
@@ -136,7 +134,7 @@ Public Class Form1
                         ' At 00:00:00 this steps back to 23:59:59 of the previous day, so the
                         ' countdown itself never stops at zero. Stopping is left to Timer2_Tick.
                         timeObj = timeObj.AddSeconds(-1)
-                        Me.TimeSpim = timeObj.ToLongTimeString
+                        Me.TimeSpim = timeObj.ToString("HH:mm:ss")
                         Me.Label1.Text = Me.TimeSpim
                         ' Hook errors are caught here so they never reach the outer Catch. The
                         ' label has already been updated by this point.
@@ -638,14 +636,15 @@ Public Class Form1
                     If False Then
                         timeObj = Date.Parse("60:60:60")
                     End If
+                    ' Vhall is never set, so the step that counts it down stays off with its parse.
                     If False Then
                         timeObj = Date.Parse(Me.Vhall)
-                    End If
                     timeObj = timeObj.AddSeconds(-1)
                     Me.TimeSpim = timeObj.ToLongTimeString
                     Me.Label1.Text = Me.Vhall
                     Me.Label1.Text = Vhall
                     BombAktive = True
+                    End If
                 Catch ex As Exception
                     My.Application.Log.DefaultFileLogWriter.WriteLine(ex.Message, "LENA-QUAVEVO")
                 Finally

@@ -1,0 +1,38 @@
+// Stand-in for Microsoft.VisualBasic.PowerPacks: ShapeContainer draws the line shapes it holds.
+using System.Collections.Generic;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Microsoft.VisualBasic.PowerPacks
+{
+    public abstract class Shape
+    {
+        public string Name { get; set; }
+        public Color BorderColor { get; set; } = SystemColors.WindowText;
+        internal abstract void Draw(Graphics g);
+    }
+
+    public class LineShape : Shape
+    {
+        public int X1 { get; set; }
+        public int Y1 { get; set; }
+        public int X2 { get; set; }
+        public int Y2 { get; set; }
+
+        internal override void Draw(Graphics g)
+        {
+            using (var pen = new Pen(BorderColor)) g.DrawLine(pen, X1, Y1, X2, Y2);
+        }
+    }
+
+    public class ShapeContainer : UserControl
+    {
+        public List<Shape> Shapes { get; } = new List<Shape>();
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            foreach (var shape in Shapes) shape.Draw(e.Graphics);
+        }
+    }
+}

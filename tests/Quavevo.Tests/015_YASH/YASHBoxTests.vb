@@ -1,0 +1,29 @@
+Imports YASH
+
+Public Class YASHBoxTests
+    ' 015-1: the editor colours keywords, strings, numbers and comments as the text is set.
+    <Fact>
+    Public Sub ColoursKeywordStringNumberAndComment()
+        Using f As New Form, box As New YASHBox
+            f.Controls.Add(box)
+            f.Show()
+            box.KeyWords = {"dim"}
+            box.KeyColor = Color.Blue
+            box.StringColor = Color.DarkRed
+            box.IntegerColor = Color.Aqua
+            box.CommentColor = Color.Green
+            box.Text = "dim a = 5 ""abc"" 'note"
+            Application.DoEvents()
+            Dim rtb = box.Controls.OfType(Of RichTextBox)().Single()
+            Dim colourAt = Function(i As Integer)
+                               rtb.Select(i, 1)
+                               Return rtb.SelectionColor.ToArgb()
+                           End Function
+            Assert.Equal(Color.Blue.ToArgb(), colourAt(0))
+            Assert.Equal(Color.Black.ToArgb(), colourAt(4))
+            Assert.Equal(Color.Aqua.ToArgb(), colourAt(8))
+            Assert.Equal(Color.DarkRed.ToArgb(), colourAt(11))
+            Assert.Equal(Color.Green.ToArgb(), colourAt(18))
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,71 @@
+Imports Quavevo.BeldeVia.ixvevo
+Imports Quavevo.BeldeVia.ixvevo.AnorexiaFilleSeracher.FilleSerachToolset
+Imports Quavevo.BeldeVia.ixvevo.Higscore
+
+Public Class IxvevoTests
+    ' 024-2: a first run starts empty, keeps the top 10 sorted and finds them again after closing.
+    <Fact>
+    Public Sub EntryScoreKeepsTopTenAcrossRuns()
+        Dim dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(dir)
+        Dim old = Environment.CurrentDirectory
+        Environment.CurrentDirectory = dir
+        Try
+            Using f As New EntryScore
+                f.Show()
+                CType(f.Controls.Find("TabControl1", True)(0), TabControl).SelectedIndex = 1
+                For i = 1 To 11
+                    f.Controls.Find("TextBox1", True)(0).Text = "p" & i
+                    f.Controls.Find("TextBox2", True)(0).Text = (i * 7 Mod 12).ToString()
+                    CType(f.Controls.Find("Button1", True)(0), Button).PerformClick()
+                Next
+                f.Close()
+            End Using
+            Assert.True(File.Exists("test.dat"))
+            Using f As New EntryScore
+                f.Show()
+                Dim lv = CType(f.Controls.Find("ListView1", True)(0), ListView)
+                Dim scores = lv.Items.Cast(Of ListViewItem)().Select(Function(it) CInt(it.SubItems(1).Text)).ToList()
+                Assert.Equal({11, 10, 9, 8, 7, 6, 5, 4, 3, 2}, scores)
+                f.Close()
+            End Using
+        Finally
+            Environment.CurrentDirectory = old
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HighscoreLoadOfMissingFileThrows()
+        Assert.Throws(Of Exception)(Sub() Call New ClassHighscore(10).Load(Path.Combine(Path.GetTempPath(), "no-such-highscore.dat")))
+    End Sub
+
+    ' 024-3: Dirlist finds files by extension in the folder and its subfolders.
+    <Fact>
+    Public Sub DirlistFindsFilesByExtension()
+        Dim dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(Path.Combine(dir, "sub"))
+        Try
+            File.WriteAllText(Path.Combine(dir, "a.txt"), "x")
+            File.WriteAllText(Path.Combine(dir, "sub", "b.txt"), "xy")
+            File.WriteAllText(Path.Combine(dir, "c.log"), "z")
+            Dim items = New Dirlist().GetFiles(dir, "txt")
+            Assert.Equal({"a.txt", "b.txt"}, items.Select(Function(it) it.Text).OrderBy(Function(n) n))
+        Finally
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    ' 024-5: after Frontet the timer draws a frame: the newest point is red in the rightmost column.
+    <Fact>
+    Public Sub Form2DrawsFrameAfterFrontet()
+        Using f As New Global.Quavevo.BeldeVia.ixvevo.GUI.Forms.Form2
+            f.Show()
+            f.DrawNext(50)
+            Dim pb = CType(f.Controls.Find("PictureBox1", True)(0), PictureBox)
+            Dim img = CType(pb.Image, Bitmap)
+            Assert.Equal(Color.Red.ToArgb(), img.GetPixel(pb.Width - 1, 50).ToArgb())
+            f.Close()
+        End Using
+    End Sub
+End Class
