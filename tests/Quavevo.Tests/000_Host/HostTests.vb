@@ -1,4 +1,6 @@
 Imports Quavevo.Host
+Imports Quavevo.Integration
+Imports Quavevo.Valrebex.UI
 
 Public Class HostTests
     <Fact>
@@ -20,6 +22,27 @@ Public Class HostTests
             End Using
         Finally
             Directory.Delete(generic, True)
+        End Try
+    End Sub
+    <Fact>
+    Public Sub RootModeRedirectsWhenAPluginCannotLoad()
+        Dim bin As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim config = Path.Combine(bin, "Quavevo.config")
+        Dim shipped = File.ReadAllText(config)
+        Dim root = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+        Dim generic = Path.Combine(root, "Integration", "generic")
+        Directory.CreateDirectory(generic)
+        File.Copy(Path.Combine(bin, "..", "..", "..", "BrokenPlugin", "bin", "Debug", "BrokenPlugin.dll"), Path.Combine(generic, "BrokenPlugin.dll"))
+        File.WriteAllText(config, "dissplayIntegrationErrors=root")
+        Try
+            AppHost.AppHostServer.Redirects.Clear()
+            Dim plugins As New PluginController(New QuavevoController(root))
+            plugins.Init()
+            Assert.Null(plugins.Plugins.Single())
+            Assert.Equal({"Plesk -> https://support.example/app-error"}, AppHost.AppHostServer.Redirects)
+        Finally
+            File.WriteAllText(config, shipped)
+            Directory.Delete(root, True)
         End Try
     End Sub
 End Class
