@@ -119,7 +119,7 @@ Public Class ValrebexQuavevoFileComponent
             SyncLock j.SyncRoot
 
                 j.File = New FileStream(FileName, FileMode.OpenOrCreate, FileAccess.ReadWrite)
-                ' Parse leaves this stream open, so the component can save and serve it later.
+                ' Parse leaves this stream open, so the component can save or serve it later.
                 j.Parse()
                 ' The loaded pages become the first undo snapshot. InitialState gets its own copy,
                 ' so later edits and undo steps cannot alter it.
@@ -149,6 +149,7 @@ Public Class ValrebexQuavevoFileComponent
         If FileName = Nothing Then
             Throw New ArgumentException("FileName nicht angegeben!", "FileName")
         End If
+        File?.Close()
         File = New FileStream(FileName, FileMode.OpenOrCreate, FileAccess.ReadWrite)
         SaveFile()
     End Sub
@@ -196,9 +197,10 @@ Public Class ValrebexQuavevoFileComponent
                 '//Nächster offset
                 offset = offset + p.Length
             Next
-            ' The whole file is rewritten, and File stays open after saving.
+            ' Disposing the BinaryWriter also closes File, so the stream is no longer open after
+            ' saving. The whole file is rewritten.
             File.SetLength(0)
-            Using writer As New BinaryWriter(File, System.Text.Encoding.UTF8, True)
+            Using writer As New BinaryWriter(File)
                 '//Metadaten
                 writer.Write(headermagic)
                 writer.Write(ValrebexQuavevoTypeIdentifire)

@@ -12,6 +12,8 @@ Public Class WhitePageImage
             container.Add(Me)
         End If
 
+        Type = ValrebexQuavevoEntityType.Image
+        Type = ValrebexQuavevoEntityType.Image
     End Sub
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()

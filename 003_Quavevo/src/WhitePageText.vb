@@ -12,6 +12,8 @@ Public Class WhitePageText
             container.Add(Me)
         End If
 
+        Type = ValrebexQuavevoEntityType.Text
+        Type = ValrebexQuavevoEntityType.Text
     End Sub
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
