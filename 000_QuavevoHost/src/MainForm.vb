@@ -84,6 +84,7 @@ Public Class MainForm
         If f Is Nothing Then Return
         If f.FormBorderStyle = FormBorderStyle.FixedDialog AndAlso Not asChild Then
             f.ShowDialog(Me)
+            f.Dispose()
             Return
         End If
         f.MdiParent = Me

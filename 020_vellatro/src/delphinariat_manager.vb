@@ -27,6 +27,10 @@ Public Class delphinariat_manager
         ' ClearBeforeFill empties each table before it is filled.
         Me.Ixlano_delphinariatMembersTableAdapter.Fill(Me.Delphinarait_manager_elvizo.ixlano_delphinariatMembers)
         Me.Ixlano_delphinariatsTableAdapter.Fill(Me.Delphinarait_manager_elvizo.ixlano_delphinariats)
+        ' Mono's grid matches its columns to the member fields only when it binds, which it did before the
+        ' fill, while the relation had no parent row to list; binding it again matches them.
+        Me.DataGridView1.DataSource = Nothing
+        Me.DataGridView1.DataSource = Me.HfsdelphinariatshfsdelphinariatMembersBindingSource
 
     End Sub
 End Class

@@ -25,6 +25,10 @@ Public Class strafakten
         Me.Gov_namesTableAdapter.Fill(Me.Govermant_poeple.gov_names)
         Me.Gov_namesTableAdapter.Fill(Me.Govermant_poeple.gov_names)
         Me.Gov_namesTableAdapter.Fill(Me.Govermant_poeple.gov_names)
+        ' Mono's grid matches its columns to the entry fields only when it binds, which it did before the
+        ' fill, while the relation had no parent row to list; binding it again matches them.
+        Me.DataGridView1.DataSource = Nothing
+        Me.DataGridView1.DataSource = Me.GovnamesgovtypesBindingSource
 
     End Sub
 
