@@ -41,6 +41,27 @@ Partial Public Class MainForm
         AddScreen("024 ixvevo", "Form2", Function() New Quavevo.BeldeVia.ixvevo.GUI.Forms.Form2)
         AddScreen("024 ixvevo", "lo1", Function() New Quavevo.BeldeVia.ixvevo.lo1)
         AddScreen("024 ixvevo", "HeadMime", Function() New Quavevo.BeldeVia.ixvevo.HeadMime)
+        AddScreen("010 ZyclonH", "UploadImmage", Function()
+                                                   Dim client As New Quavevo.ZyclonH.Facebook.FacebookClient
+                                                   client.Connect("me", Controller.Value("FacebookAccesToken"))
+                                                   Dim f As New Quavevo.ZyclonH.UploadImmage With {.InnerClient = client}
+                                                   f.Open()
+                                                   Dim upload As New Button With {.Text = "Hochladen", .Dock = DockStyle.Bottom}
+                                                   AddHandler upload.Click, Sub() f.Save()
+                                                   f.Controls.Add(upload)
+                                                   Return f
+                                               End Function)
+        AddScreen("006 Lorsaria", "Lorsaria Mining Controll Programm", Function() New Quavevo.Melmetec.Lorsaria.Bitcoin.Mining.LorsariaMiningUI, True)
+        AddScreen("006 Lorsaria", "LorsariaSetup", Function()
+                                                       Dim setup As New Quavevo.Melmetec.Lorsaria.Bitcoin.Mining.LorsariaSetup
+                                                       setup.LinkTo(Sub(user, key, secret)
+                                                                        Controller.RuntimeSettings.Value("lorsaria.cex.User") = user
+                                                                        Controller.RuntimeSettings.Value("lorsaria.cex.Key") = key
+                                                                        Controller.RuntimeSettings.Value("lorsaria.cex.Secret") = secret
+                                                                    End Sub)
+                                                       Return setup
+                                                   End Function)
+        AddScreen("006 Lorsaria", "Lorsaria", Function() New Quavevo.Melmetec.Lorsaria.Bitcoin.Mining.Lorsaria)
     End Sub
 
     ''' <summary>The tree of life of 003's Kabbala module as a graph for the GraphControl.</summary>

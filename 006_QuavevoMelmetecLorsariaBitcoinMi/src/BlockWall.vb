@@ -59,9 +59,9 @@ End Class
     ''' Here the amounts are numeric, while the wallet-level totals above are strings; the reply
     ''' must match each declared type.
     ''' </summary>
-    <DataMember()> Public Property total_received As UInteger
-    <DataMember()> Public Property total_sent As UInteger
-    <DataMember()> Public Property final_balance As UInteger
+    <DataMember()> Public Property total_received As ULong
+    <DataMember()> Public Property total_sent As ULong
+    <DataMember()> Public Property final_balance As ULong
 End Class
 
 <DataContract()> Public Class AlterTransaction

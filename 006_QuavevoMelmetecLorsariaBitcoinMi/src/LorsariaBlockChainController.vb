@@ -9,16 +9,16 @@ Protected Controller As New LorsariaController
     ''' <remarks></remarks>
     Public Sub GetData()
         ' Get Data Download all Data (Public) für die adressen
+        _pupAddressesDta.Clear()
         For Each Item In Controller.Account.PublicAccounts
             ' Each address is fetched inside its own Try, so one failing download or parse does
             ' not stop the remaining addresses.
             Try
                 Dim acc As AlterBitcoinAddress
 
-                Dim MyWebP = QuavevoToolset.DownloadWebpage(String.Format("https://blockchain.info/de/address/{0}?format=json", Item))
+                Dim MyWebP = QuavevoToolset.DownloadWebpage(String.Format(My.Settings.BlockchainBaseAddress & "/de/address/{0}?format=json", Item))
                 acc = WebHelperModule.UnserializeObject(Of AlterBitcoinAddress)(MyWebP)
                 ' A failed address adds no entry, so this list can be shorter than PublicAccounts.
-                ' It is never cleared, so each GetData call appends again.
                 _pupAddressesDta.Add(acc)
             Catch ex As Exception
 

@@ -52,6 +52,7 @@ Public Class LorsariaMiningUI
 
         Me.UpdateModule.Interval = Convert.ToInt32(Me.NumericUpDown1.Value)
         Me.UpdateModule.Start()
+        Me.NexUpdateCoundown.Start()
 
     End Sub
 
@@ -61,7 +62,6 @@ Public Class LorsariaMiningUI
         ' values until a later tick succeeds.
         Try
             State = Me.MinController.GetMinerState
-            LastCoinsStateUnvalidate = State.unconfirmed_reward
 
             Me.hashRate.Text = String.Format("{0} Mhash/s", State.hashrate)
             Me.value1.Text = String.Format("{0} BTC", State.estimated_reward)
@@ -72,6 +72,7 @@ Public Class LorsariaMiningUI
             Me.value4.Text = String.Format("{0} BTC", (Val(State.unconfirmed_reward) + Val(State.confirmed_reward)))
 
             PostFacebook()
+            LastCoinsStateUnvalidate = State.unconfirmed_reward
         Catch ex As Exception
             ' Do Nothing
         End Try
@@ -80,9 +81,6 @@ Public Class LorsariaMiningUI
     End Sub
 
     Private Sub LorsariaMiningUI_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Frag den Controller an 
-        ControllerReqired()
-
         ' Timer.Interval rejects values below 1, so this floor keeps the Connect path at 100 ms or
         ' more.
         Me.NumericUpDown1.Minimum = 100
@@ -94,6 +92,8 @@ Public Class LorsariaMiningUI
             Me.LorsariaController = DirectCast(Me.MdiParent, Object).ControllerProxy
             QuavevoToolset.LocalController = Me.LorsariaController
         End SyncLock
+        ' Frag den Controller an 
+        ControllerReqired()
         If Me.LorsariaController.Value("lorsaria.SetupMode") = "static" Then
             ' Enable the StaticProxy over static Values (Which are Read out of the Config Files)
 
@@ -159,7 +159,6 @@ Public Class LorsariaMiningUI
     ''' This functions acquests a Initilalised Version of the HerbriHController (by Rasing an Event Up)
     ''' </summary>
     Protected Sub ControllerReqired()
-        ' Load raises this before the field is assigned from the MDI parent.
         RaiseEvent ControllerSyncReqired(Me.LorsariaController)
     End Sub
 
@@ -172,9 +171,8 @@ Public Class LorsariaMiningUI
         End If
 
         Dim AktualState As MiningAcount = Me.MinController.GetMinerState()
-        ' Posting happens only when this second fetch differs from the unconfirmed reward stored
-        ' on the same tick.
-        If Me.LastCoinsStateUnvalidate = AktualState.unconfirmed_reward Then
+        ' Posting happens only when this fetch differs from the unconfirmed reward of the last tick.
+        If Me.LastCoinsStateUnvalidate Is Nothing OrElse Me.LastCoinsStateUnvalidate = AktualState.unconfirmed_reward Then
             Exit Sub
         End If
 
@@ -186,7 +184,7 @@ Public Class LorsariaMiningUI
         Dim Nachricht As String = "Ich habe eben {0} neue BitCoins bekommen. !"
         ' The posted amount is the whole unconfirmed reward read on the tick, not the increase
         ' since the last post.
-        WebHelperModule.PostToFacebook(String.Format(Nachricht, Me.LastCoinsStateUnvalidate))
+        WebHelperModule.PostToFacebook(String.Format(Nachricht, AktualState.unconfirmed_reward))
 
 
     End Sub

@@ -43,6 +43,33 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:5091")>  _
+        Public ReadOnly Property PoolBaseAddress() As String
+            Get
+                Return CType(Me("PoolBaseAddress"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://blockchain.info")>  _
+        Public ReadOnly Property BlockchainBaseAddress() As String
+            Get
+                Return CType(Me("BlockchainBaseAddress"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://cex.io")>  _
+        Public ReadOnly Property CexBaseAddress() As String
+            Get
+                Return CType(Me("CexBaseAddress"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

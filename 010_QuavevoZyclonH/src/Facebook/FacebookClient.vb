@@ -16,12 +16,12 @@ Public Class FacebookAccountInfo
     Property AccesToken As String
     Property AccountData As FacebookAccount
     Sub PostText(Value As String)
-        Dim link As String = "https://graph.facebook.com/me/feed"
+        Dim link As String = My.Settings.GraphBaseAddress & "/me/feed"
         Dim web As New WebClient
         ' This setting is process-wide. It drops the Expect: 100-continue handshake so the body
         ' goes out with the headers, and it stays off for every later request.
         ServicePointManager.Expect100Continue = False
-        Dim postData As Byte() = Encoding.UTF8.GetBytes("message=" & Value & "&access_token=" & AccesToken)
+        Dim postData As Byte() = Encoding.UTF8.GetBytes("message=" & Uri.EscapeDataString(Value) & "&access_token=" & AccesToken)
         Dim resp As Byte()
         ' Errors are swallowed and the response is discarded, so callers get no signal whether the
         ' post was made.
@@ -36,7 +36,7 @@ Public Class FacebookAccountInfo
     ''' </summary>
     ReadOnly Property Accounts As PageAdministration.DataModell.Pages
         Get
-            Dim ShitLink As String = String.Format("https://graph.facebook.com/me/accounts?access_token={0}/", AccesToken)
+            Dim ShitLink As String = String.Format(My.Settings.GraphBaseAddress & "/me/accounts?access_token={0}", AccesToken)
             Dim DataString As String = QuavevoToolset.DownloadWebpage(ShitLink, False)
             ' In VB a string equals Nothing when it is null or empty, so both cases return an
             ' empty Pages instead of deserializing.
@@ -52,9 +52,9 @@ Public Class FacebookAccountInfo
         Dim link As String
         ' Nothing or an empty string selects the token owner's own tagged places.
         If user = Nothing Then
-            link = String.Format("https://graph.facebook.com/{0}/tagged_places?access_token={1}", "me", AccesToken)
+            link = String.Format(My.Settings.GraphBaseAddress & "/{0}/tagged_places?access_token={1}", "me", AccesToken)
         Else
-            link = String.Format("https://graph.facebook.com/{0}/tagged_places?access_token={1}", user, AccesToken)
+            link = String.Format(My.Settings.GraphBaseAddress & "/{0}/tagged_places?access_token={1}", user, AccesToken)
         End If
 
         Dim linkdata As String = QuavevoToolset.DownloadWebpage(link, False)
@@ -71,7 +71,7 @@ Public Class FacebookAccountInfo
         ' exception.
         Try
 
-            Dim Link As String = String.Format("https://graph.facebook.com/search?q={0}&type=place&access_token={1}", Query, AccesToken)
+            Dim Link As String = String.Format(My.Settings.GraphBaseAddress & "/search?q={0}&type=place&access_token={1}", Uri.EscapeDataString(Query), AccesToken)
             Dim GraData As String = QuavevoToolset.DownloadWebpage(Link, False)
             Dim ReturnValue As FacebookDataArray = WebHelperModule.UnserializeObject(Of FacebookDataArray)(GraData)
             Return ReturnValue
@@ -86,7 +86,7 @@ Public Class FacebookAccountInfo
     Function SerachPlaces(Query As String, Cursor As String) As FacebookDataArray
         Try
 
-            Dim Link As String = String.Format("https://graph.facebook.com/search?q={0}&type=place&access_token={1}&after={2}", Query, AccesToken, Cursor)
+            Dim Link As String = String.Format(My.Settings.GraphBaseAddress & "/search?q={0}&type=place&access_token={1}&after={2}", Uri.EscapeDataString(Query), AccesToken, Cursor)
             Dim GraData As String = QuavevoToolset.DownloadWebpage(Link, False)
             Dim ReturnValue As FacebookDataArray = WebHelperModule.UnserializeObject(Of FacebookDataArray)(GraData)
             Return ReturnValue
@@ -99,7 +99,7 @@ Public Class FacebookAccountInfo
     Function GetPlace(PlaceID As String) As FacebookPlace
         Try
 
-            Dim Link As String = String.Format("https://graph.facebook.com/{0}?access_token={1}", PlaceID, AccesToken)
+            Dim Link As String = String.Format(My.Settings.GraphBaseAddress & "/{0}?access_token={1}", PlaceID, AccesToken)
             Dim GraData As String = QuavevoToolset.DownloadWebpage(Link, False)
             Dim ReturnValue As FacebookPlace = WebHelperModule.UnserializeObject(Of FacebookPlace)(GraData)
             Return ReturnValue
@@ -120,10 +120,10 @@ Public Class FacebookAccountInfo
     End Function
 
     Sub PostText(Value As String, Place As String)
-        Dim link As String = "https://graph.facebook.com/me/feed"
+        Dim link As String = My.Settings.GraphBaseAddress & "/me/feed"
         Dim web As New WebClient
         ServicePointManager.Expect100Continue = False
-        Dim postData As Byte() = Encoding.UTF8.GetBytes("message=" & Value & "&place=" & Place & "&access_token=" & AccesToken)
+        Dim postData As Byte() = Encoding.UTF8.GetBytes("message=" & Uri.EscapeDataString(Value) & "&place=" & Place & "&access_token=" & AccesToken)
         Dim resp As Byte()
         Dim RespString As String
         Try
@@ -139,7 +139,7 @@ Public Class FacebookAccountInfo
     ''' </summary>
     Sub PostImageThreadSync(ImmagePath As String)
         Dim Arguments As String = ""
-        Dim Link As String = "https://graph.facebook.com/me/photos"
+        Dim Link As String = My.Settings.GraphBaseAddress & "/me/photos"
         Dim myClient As New WebClient
         ServicePointManager.Expect100Continue = False
         Arguments = "?access_token=" & AccesToken
@@ -151,7 +151,7 @@ Public Class FacebookAccountInfo
     End Sub
     Sub PostImage(ImmagePath As String)
         Dim Arguments As String = ""
-        Dim Link As String = "https://graph.facebook.com/me/photos"
+        Dim Link As String = My.Settings.GraphBaseAddress & "/me/photos"
         Dim myClient As New WebClient
         ServicePointManager.Expect100Continue = False
         Arguments = "?access_token=" & AccesToken
@@ -172,10 +172,10 @@ Public Class FacebookAccountInfo
     ''' </summary>
     Sub PostImage(ImmagePath As String, MessageText As String)
         Dim Arguments As String = ""
-        Dim Link As String = "https://graph.facebook.com/me/photos"
+        Dim Link As String = My.Settings.GraphBaseAddress & "/me/photos"
         Dim myClient As New WebClient
         ServicePointManager.Expect100Continue = False
-        Arguments = "?message=" & MessageText & "&access_token=" & AccesToken
+        Arguments = "?message=" & Uri.EscapeDataString(MessageText) & "&access_token=" & AccesToken
         AddHandler myClient.UploadProgressChanged, AddressOf Me.UploadProgessChange
         AddHandler myClient.UploadFileCompleted, AddressOf Me.UploadFertig
         Try
@@ -216,7 +216,7 @@ Public Class FacebookAccountInfo
         ' The window spans 24 hours from ToDate. For example, ToDate at 00:00 covers that day up
         ' to the next 00:00.
         Dim UntilTimestamp As UInt32 = QuavevoToolset.ConvertDateToUnixTimestamp(ToDate.AddHours(24))
-        Dim ShitLink As String = String.Format("https://graph.facebook.com/{0}/posts?access_token={1}&since={2}&until={3}&limit={4}", "me", AccesToken, FromTimestamp, UntilTimestamp, 1994)
+        Dim ShitLink As String = String.Format(My.Settings.GraphBaseAddress & "/{0}/posts?access_token={1}&since={2}&until={3}&limit={4}", "me", AccesToken, FromTimestamp, UntilTimestamp, 1994)
         Dim DataString As String = QuavevoToolset.DownloadWebpage(ShitLink, False)
         ' An empty response gives an empty FacebookWallObject.
         If DataString.Length > 0 Then
@@ -274,7 +274,7 @@ Public Class FacebookClient
         Dim AccountGetData As String
         Dim WallGetData As String
         Dim PictureGetData As String
-        AccountGetData = QuavevoToolset.DownloadWebpage("https://graph.facebook.com/" & Account & "/" & "?access_token=" & AccesToken, False)
+        AccountGetData = QuavevoToolset.DownloadWebpage(My.Settings.GraphBaseAddress & "/" & Account & "/" & "?access_token=" & AccesToken, False)
 
         If AccountGetData <> Nothing Then
             Dim AccountData As FacebookAccount = WebHelperModule.UnserializeObject(Of FacebookAccount)(AccountGetData)
@@ -285,14 +285,14 @@ Public Class FacebookClient
         '################## End of AccountData
         '################## AlbumData
 
-        AlbumLink = QuavevoToolset.DownloadWebpage("https://graph.facebook.com/" & Account & "/" & "albums?access_token=" & AccesToken, False)
+        AlbumLink = QuavevoToolset.DownloadWebpage(My.Settings.GraphBaseAddress & "/" & Account & "/" & "albums?access_token=" & AccesToken, False)
 
         If AlbumLink <> Nothing Then
             Dim DeseralizeString As FacebookAlbumObject = WebHelperModule.UnserializeObject(Of FacebookAlbumObject)(AlbumLink)
             ReturnValue.Albums = DeseralizeString
         Else
         End If
-        PictureGetData = QuavevoToolset.DownloadWebpage("https://graph.facebook.com/" & Account & "/" & "photos/?access_token=" & AccesToken, False)
+        PictureGetData = QuavevoToolset.DownloadWebpage(My.Settings.GraphBaseAddress & "/" & Account & "/" & "photos/?access_token=" & AccesToken, False)
 
         If PictureGetData <> Nothing Then
             Dim PictureData As FacebookPhotosObject = WebHelperModule.UnserializeObject(Of FacebookPhotosObject)(PictureGetData)
@@ -300,7 +300,7 @@ Public Class FacebookClient
         Else
             'Kan nich auf die Datail zugreifen bzw. die Datei existiert nicht? da stimmt wohl etwas nicht :(
         End If
-        WallGetData = QuavevoToolset.DownloadWebpage("https://graph.facebook.com/" & Account & "/" & "posts/?access_token=" & AccesToken, False)
+        WallGetData = QuavevoToolset.DownloadWebpage(My.Settings.GraphBaseAddress & "/" & Account & "/" & "posts/?access_token=" & AccesToken, False)
 
         If WallGetData <> Nothing Then
             Dim PictureData As FacebookWallObject = WebHelperModule.UnserializeObject(Of FacebookWallObject)(WallGetData)
@@ -322,7 +322,7 @@ Public Class FacebookClient
         Dim AccountGetData As String
         Dim WallGetData As String
         Dim PictureGetData As String
-        AccountGetData = QuavevoToolset.DownloadWebpage("https://graph.facebook.com/" & Account & "/" & "?access_token=" & AccesToken, False)
+        AccountGetData = QuavevoToolset.DownloadWebpage(My.Settings.GraphBaseAddress & "/" & Account & "/" & "?access_token=" & AccesToken, False)
 
         If AccountGetData <> Nothing Then
             Dim AccountData As FacebookAccount = WebHelperModule.UnserializeObject(Of FacebookAccount)(AccountGetData)
@@ -333,14 +333,14 @@ Public Class FacebookClient
         '################## End of AccountData
         '################## AlbumData
 
-        AlbumLink = QuavevoToolset.DownloadWebpage("https://graph.facebook.com/" & Account & "/" & "albums?access_token=" & AccesToken, False)
+        AlbumLink = QuavevoToolset.DownloadWebpage(My.Settings.GraphBaseAddress & "/" & Account & "/" & "albums?access_token=" & AccesToken, False)
 
         If AlbumLink <> Nothing Then
             Dim DeseralizeString As FacebookAlbumObject = WebHelperModule.UnserializeObject(Of FacebookAlbumObject)(AlbumLink)
             ReturnValue.Albums = DeseralizeString
         Else
         End If
-        PictureGetData = QuavevoToolset.DownloadWebpage("https://graph.facebook.com/" & Account & "/" & "photos/?access_token=" & AccesToken, False)
+        PictureGetData = QuavevoToolset.DownloadWebpage(My.Settings.GraphBaseAddress & "/" & Account & "/" & "photos/?access_token=" & AccesToken, False)
 
         If PictureGetData <> Nothing Then
             Dim PictureData As FacebookPhotosObject = WebHelperModule.UnserializeObject(Of FacebookPhotosObject)(PictureGetData)
@@ -348,7 +348,7 @@ Public Class FacebookClient
         Else
             'Kan nich auf die Datail zugreifen bzw. die Datei existiert nicht? da stimmt wohl etwas nicht :(
         End If
-        WallGetData = QuavevoToolset.DownloadWebpage("https://graph.facebook.com/" & Account & "/" & "posts/?access_token=" & AccesToken, False)
+        WallGetData = QuavevoToolset.DownloadWebpage(My.Settings.GraphBaseAddress & "/" & Account & "/" & "posts/?access_token=" & AccesToken, False)
 
         If WallGetData <> Nothing Then
             Dim PictureData As FacebookWallObject = WebHelperModule.UnserializeObject(Of FacebookWallObject)(WallGetData)
@@ -358,7 +358,7 @@ Public Class FacebookClient
         End If
 
         ' This always points at the token owner's picture ("me"), whatever Account names.
-        ReturnValue.ImageInfo = "https://graph.facebook.com/me/picture?width=2000&height=2000&access_token=" & AccesToken
+        ReturnValue.ImageInfo = My.Settings.GraphBaseAddress & "/me/picture?width=2000&height=2000&access_token=" & AccesToken
         Return ReturnValue
     End Function
 End Class

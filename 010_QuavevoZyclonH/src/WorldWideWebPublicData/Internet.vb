@@ -26,7 +26,7 @@ Namespace WorldWideWebPublicData
             ' IsVaild False and ResultData Nothing.
             CheckYouTubeVideo = Nothing
             Try
-                CheckYouTubeVideo.ResultData = WebHelperModule.UnserializeObject(Of VaildYouTubeVideoObject)(QuavevoToolset.DownloadWebpage("https://www.youtube.com/oembed?format=json&url=" & VideoLink, False))
+                CheckYouTubeVideo.ResultData = WebHelperModule.UnserializeObject(Of VaildYouTubeVideoObject)(QuavevoToolset.DownloadWebpage(My.Settings.OEmbedAddress & "?format=json&url=" & Uri.EscapeDataString(VideoLink), False))
                 CheckYouTubeVideo.IsVaild = True
             Catch
                 CheckYouTubeVideo.IsVaild = False

@@ -97,7 +97,7 @@ Namespace Facebook.Magrathea
         ''' </summary>
         Public ReadOnly Property PageImage As String
             Get
-                Return "https://graph.facebook.com/me/picture?type=large&access_token=" & AccessToken
+                Return My.Settings.GraphBaseAddress & "/me/picture?type=large&access_token=" & AccessToken
             End Get
         End Property
 
@@ -120,14 +120,14 @@ Namespace Facebook.Magrathea
             If can_post = True Then
                 Dim SPath As String
                 Dim data() As Byte
-                SPath = "https://graph.facebook.com/me/feed"
+                SPath = My.Settings.GraphBaseAddress & "/me/feed"
                 Dim uploadClient As New WebClient
                 Dim uploadData As Byte()
                 ' This is a process-wide ServicePointManager setting. It turns off the
                 ' 100-Continue handshake for every later request in the application, not just this
                 ' upload.
                 ServicePointManager.Expect100Continue = False
-                uploadData = Encoding.UTF8.GetBytes("message=" & message & "&access_token=" & AccessToken)
+                uploadData = Encoding.UTF8.GetBytes("message=" & Uri.EscapeDataString(message) & "&access_token=" & AccessToken)
 
                 Try
                     data = uploadClient.UploadData(SPath, uploadData)
@@ -154,11 +154,11 @@ Namespace Facebook.Magrathea
             If can_post = True Then
                 Dim SPath As String
                 Dim data() As Byte
-                SPath = "https://graph.facebook.com/me/feed"
+                SPath = My.Settings.GraphBaseAddress & "/me/feed"
                 Dim uploadClient As New WebClient
                 Dim uploadData As Byte()
                 ServicePointManager.Expect100Continue = False
-                uploadData = Encoding.UTF8.GetBytes("link=" & Link & "&access_token=" & AccessToken)
+                uploadData = Encoding.UTF8.GetBytes("link=" & Uri.EscapeDataString(Link) & "&access_token=" & AccessToken)
 
                 Try
                     data = uploadClient.UploadData(SPath, uploadData)
@@ -185,11 +185,11 @@ Namespace Facebook.Magrathea
             If can_post = True Then
                 Dim SPath As String
                 Dim data() As Byte
-                SPath = "https://graph.facebook.com/me/feed"
+                SPath = My.Settings.GraphBaseAddress & "/me/feed"
                 Dim uploadClient As New WebClient
                 Dim uploadData As Byte()
                 ServicePointManager.Expect100Continue = False
-                uploadData = Encoding.UTF8.GetBytes("message=" & message & "&access_token=" & AccessToken & "&link=" & Link)
+                uploadData = Encoding.UTF8.GetBytes("message=" & Uri.EscapeDataString(message) & "&access_token=" & AccessToken & "&link=" & Uri.EscapeDataString(Link))
 
                 Try
                     data = uploadClient.UploadData(SPath, uploadData)
@@ -247,7 +247,7 @@ Namespace Facebook.PageAdministration.DataModell
         ''' </summary>
         Public Function GetPage() As Magrathea.PageObject
             Try
-                Dim fbPage As Magrathea.PageObject = UnserializeObject(Of Magrathea.PageObject)(DownloadWebpage(String.Format("https://graph.facebook.com/me/?access_token={0}/", access_token), False))
+                Dim fbPage As Magrathea.PageObject = UnserializeObject(Of Magrathea.PageObject)(DownloadWebpage(String.Format(My.Settings.GraphBaseAddress & "/me/?access_token={0}", access_token), False))
                 ' Needed because AccessToken is not deserialized. PageImage, Messages and the Post
                 ' methods all depend on it.
                 fbPage.AccessToken = access_token

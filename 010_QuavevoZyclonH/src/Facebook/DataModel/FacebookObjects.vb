@@ -1,0 +1,133 @@
+Imports System.Runtime.Serialization
+Imports System.Collections.Generic
+
+Namespace Facebook.DataModel
+    ''' <summary>
+    ''' Any Graph object: its id and, where the Graph gives one, its name.
+    ''' </summary>
+    <DataContract()> _
+    Public Class FacebookObject
+        <DataMember()> _
+        Public Property id As String
+
+        <DataMember()> _
+        Public Property name As String
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookPagingCursors
+        <DataMember()> _
+        Public Property before As String
+
+        <DataMember()> _
+        Public Property after As String
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookPagingObject
+        <DataMember()> _
+        Public Property cursors As FacebookPagingCursors
+
+        <DataMember()> _
+        Public Property [next] As String
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookPlaceObject
+        Inherits FacebookObject
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookAccount
+        Inherits FacebookObject
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookFriendsObject
+        Inherits FacebookDataArray
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookAlbumObject
+        Inherits FacebookDataArray
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookPhotosObject
+        Inherits FacebookDataArray
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookWallEntryObject
+        Inherits FacebookObject
+        <DataMember()> _
+        Public Property message As String
+
+        <DataMember()> _
+        Public Property created_time As String
+
+        <DataMember()> _
+        Public Property place As FacebookPlaceObject
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookWallObject
+        <DataMember()> _
+        Public Property data As New List(Of FacebookWallEntryObject)
+
+        <DataMember()> _
+        Public Property paging As FacebookPagingObject
+    End Class
+
+    <DataContract()> _
+    Public Class FacebookWallCoverObject
+        <DataMember()> _
+        Public Property source As String
+    End Class
+
+    <DataContract()> _
+    Public Class PageParkingObject
+        <DataMember()> _
+        Public Property street As Integer
+
+        <DataMember()> _
+        Public Property lot As Integer
+
+        <DataMember()> _
+        Public Property valet As Integer
+    End Class
+
+    <DataContract()> _
+    Public Class Messages
+        Inherits FacebookDataArray
+    End Class
+End Namespace
+
+Namespace Facebook.DataModel.DisgonticDataObjects
+    ''' <summary>
+    ''' Answer of the Graph's debug_token: the checked token's data.
+    ''' </summary>
+    <DataContract()> _
+    Public Class AccessTokenDebugerPage
+        <DataMember()> _
+        Public Property data As AccessTokenDebugData
+    End Class
+
+    <DataContract()> _
+    Public Class AccessTokenDebugData
+        <DataMember()> _
+        Public Property app_id As String
+
+        <DataMember()> _
+        Public Property user_id As String
+
+        <DataMember()> _
+        Public Property is_valid As Boolean
+
+        <DataMember()> _
+        Public Property expires_at As Long
+
+        <DataMember()> _
+        Public Property scopes As String()
+    End Class
+End Namespace
