@@ -372,6 +372,9 @@ Public Class YASHBox
         Catch ex As Exception
 
         End Try
+        ' A mark at the end of its line leaves an empty search text, whose matches throw above: the caret
+        ' goes back to where the user types in any case.
+        Me.RichTextBox1.Select(Position, 0)
 
         LockWindowUpdate(0)
         changed = 0

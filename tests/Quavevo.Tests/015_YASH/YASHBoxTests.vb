@@ -26,4 +26,19 @@ Public Class YASHBoxTests
             Assert.Equal(Color.Green.ToArgb(), colourAt(18))
         End Using
     End Sub
+    ' A comment mark typed at the end of a line keeps the caret after it.
+    <Fact>
+    Public Sub CaretStaysAfterACommentMarkTypedAtTheEnd()
+        Using f As New Form, box As New YASHBox
+            f.Controls.Add(box)
+            f.Show()
+            box.CommentColor = Color.Green
+            Dim rtb = box.Controls.OfType(Of RichTextBox)().Single()
+            rtb.Text = "dim a"
+            rtb.Select(rtb.TextLength, 0)
+            rtb.SelectedText = " '"
+            Application.DoEvents()
+            Assert.Equal(rtb.TextLength, rtb.SelectionStart)
+        End Using
+    End Sub
 End Class
