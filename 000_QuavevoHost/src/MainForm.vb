@@ -27,6 +27,8 @@ Public Class MainForm
         Controls.Add(MainMenu)
         Controller = New QuavevoController(My.Application.Info.DirectoryPath)
         QuavevoToolset.LocalController = Controller
+        ' The Facebook token the configuration holds is the one the program posts with.
+        Controller.RuntimeSettings.Value("FacebookAccesToken") = Controller.Value("FacebookAccesToken")
         AddScreens()
     End Sub
 

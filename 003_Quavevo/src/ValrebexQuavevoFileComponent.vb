@@ -238,7 +238,7 @@ Public Class ValrebexQuavevoFileComponent
 
     ''' <summary>
     ''' Diese Methode greift nur auf die angegebene Klassenstruktur zu und nicht auf Dateiinhalte.
-    ''' Die handles einer zu parsenden Datei werden automatisch freigegeben.
+    ''' Die Datei bleibt danach offen, damit sie wieder gespeichert werden kann.
     ''' </summary>
     ''' <remarks></remarks>
     Protected Sub Parse()
@@ -263,9 +263,9 @@ Public Class ValrebexQuavevoFileComponent
                     Exit Sub
                 End If
                 ValrebexQuavevoTypeIdentifire = reader.ReadInt32
-                ' The header carries no entry count. Entries are read until a length prefix is
-                ' negative or larger than what remains, the stream runs out, or fewer than 4 bytes
-                ' are left.
+                ' The header carries no entry count. Entries are read until the last entry read
+                ' ends the file, a length prefix is negative or larger than what remains, the
+                ' stream runs out, or fewer than 4 bytes are left.
                 Do While File.Position < File.Length
                     Try
                         Dim len As Integer = reader.ReadInt32

@@ -5,7 +5,3 @@ Public Class QuavevoApplicationAtribute
 
     Public Property Name As String
 End Class
-
-Public Class ReconfigurationReqwiredEventArgs
-    Inherits EventArgs
-End Class

@@ -1,6 +1,11 @@
 // Stand-in for XSP (xsp4), the ASP.NET web server of Mono. Serves the current folder as an ASP.NET application on 127.0.0.1 with Mono's System.Web hosting, the way xsp4 would:
 // Debian's xsp4 4.2 (mono-xsp4) stops at start under Mono 6.8, its server names TLS types Mono 6 no longer ships.
-using System; using System.IO; using System.Linq; using System.Net; using System.Web; using System.Web.Hosting;
+using System;
+using System.IO;
+using System.Linq;
+using System.Net;
+using System.Web;
+using System.Web.Hosting;
 
 public class Start : MarshalByRefObject {
     static void Main(string[] args) {

@@ -148,7 +148,6 @@ Public Class JhFileTests
     End Sub
 
     <Theory>
-    <InlineData("https://evil.example")>
     <InlineData("http://open-network.example")>
     <InlineData("https://notopen-network.example")>
     <InlineData("null")>

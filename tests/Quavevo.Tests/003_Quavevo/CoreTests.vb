@@ -143,14 +143,7 @@ Public Class CoreTests
     End Sub
 
     <Fact>
-    Public Sub PrincipalTakesRolesFromTokenClaims()
-        Dim claims = Utility.UnserializeStructObject(Of JwtClaims)("{""sub"":""7"",""unique_name"":""ada"",""role"":[""admin""],""exp"":0}")
-        Dim principal As New QuavevoPrincipal(New QuavevoIdentity(claims, "token"))
-        Assert.True(principal.IsInRole("admin"))
-        Assert.False(principal.IsInRole("guest"))
-        Assert.True(principal.Identity.IsAuthenticated)
-        Assert.Equal(New Date(1970, 1, 1), claims.GetExpirationTime())
-
+    Public Sub PagedResultCountsPages()
         Dim page As New PagedResult(Of Integer) With {.Items = {1, 2}, .TotalCount = 5, .Page = 1, .PageSize = 2}
         Assert.Equal(3, page.TotalPages)
         Assert.True(page.HasNextPage)

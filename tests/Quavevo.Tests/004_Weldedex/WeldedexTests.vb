@@ -47,9 +47,13 @@ Public Class WeldedexTests
     End Sub
 
     <Fact>
-    Public Sub MoodIsChosenBeforeFertig()
-        Dim f As New qeFeelCounter
-        f.Show()
+    Public Sub StimmungOpensTheMoodDialogAndFertigNeedsAMood()
+        Dim main As New Quavevo.Host.MainForm
+        Dim window As New WeldedexWindow With {.MdiParent = main}
+        UiHelper.AnswerBoxes(AddressOf main.Show)
+        window.Show()
+        Field(Of Button)(window, "Button2").PerformClick()
+        Dim f = main.MdiChildren.OfType(Of qeFeelCounter)().Single()
         Assert.Single(UiHelper.AnswerBoxes(AddressOf Field(Of Button)(f, "OK_Button").PerformClick))
         Field(Of Button)(f, "Button4").PerformClick()
         Assert.Equal(4, f.CurrentCedomSelection)

@@ -36,6 +36,13 @@ Partial Public Class GraphControl
     Public Property MaxZoom As Single = 10.0F
 #End Region
 
+    Public Sub New()
+        InitializeComponent()
+        Controls.Add(HScrollBar)
+        Controls.Add(VScrollBar)
+        _timer.Start()
+    End Sub
+
 #Region "M2 - PROPERTIES Grpah Model"
     ''' <summary>
     ''' The model is stored as given, not copied; adding nodes to its lists later triggers no scroll
@@ -326,13 +333,6 @@ Partial Public Class GraphControl
 #End Region
 
 #Region "M7.2 - Mouse Hadling"
-
-    Public Sub New()
-        InitializeComponent()
-        Controls.Add(HScrollBar)
-        Controls.Add(VScrollBar)
-        _timer.Start()
-    End Sub
 
     ''' <summary>
     ''' Left button on a node starts dragging it; the middle button starts panning.

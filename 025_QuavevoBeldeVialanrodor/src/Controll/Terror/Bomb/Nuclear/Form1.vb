@@ -639,19 +639,18 @@ Public Class Form1
                     ' Vhall is never set, so the step that counts it down stays off with its parse.
                     If False Then
                         timeObj = Date.Parse(Me.Vhall)
-                    timeObj = timeObj.AddSeconds(-1)
-                    Me.TimeSpim = timeObj.ToLongTimeString
-                    Me.Label1.Text = Me.Vhall
-                    Me.Label1.Text = Vhall
-                    BombAktive = True
+                        timeObj = timeObj.AddSeconds(-1)
+                        Me.TimeSpim = timeObj.ToLongTimeString
+                        Me.Label1.Text = Me.Vhall
+                        Me.Label1.Text = Vhall
+                        BombAktive = True
                     End If
                 Catch ex As Exception
                     My.Application.Log.DefaultFileLogWriter.WriteLine(ex.Message, "LENA-QUAVEVO")
                 Finally
                     ' This is the only place the countdown is stopped. It needs TimeSpim to read
-                    ' exactly "00:00:00", which happens when Timer1 reaches zero and the culture
-                    ' formats it that way. At that point it disarms, stops both timers and leaves
-                    ' outputs as Hook set them.
+                    ' exactly "00:00:00", which happens when Timer1 reaches zero. At that point it
+                    ' disarms, stops both timers and leaves outputs as Hook set them.
                     If Me.TimeSpim = "00:00:00" Then
                         BombAktive = False
                         Timer1.Stop()

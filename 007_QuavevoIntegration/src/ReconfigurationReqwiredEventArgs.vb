@@ -1,0 +1,4 @@
+''' <summary>Event data of IPlugin.ReconfigurationReqwired.</summary>
+Public Class ReconfigurationReqwiredEventArgs
+    Inherits EventArgs
+End Class
