@@ -79,10 +79,6 @@ Public MustInherit Class NpgsqlTableAdapter
         Return _adapter.Update(dataTable)
     End Function
 
-    Public Overridable Function Update(ByVal dataSet As DataSet) As Integer
-        Return _adapter.Update(dataSet, _tableName)
-    End Function
-
     Public Overridable Function Update(ByVal dataRows As DataRow()) As Integer
         Return If(dataRows.Length = 0, 0, _adapter.Update(dataRows))
     End Function
@@ -100,7 +96,6 @@ Public MustInherit Class NpgsqlTableAdapterManager
 
     Public Enum UpdateOrderOption
         InsertUpdateDelete = 0
-        UpdateInsertDelete = 1
     End Enum
 
     Public Property UpdateOrder As UpdateOrderOption
@@ -113,10 +108,8 @@ Public MustInherit Class NpgsqlTableAdapterManager
         If dataSet Is Nothing Then Throw New ArgumentNullException("dataSet")
         If Not dataSet.HasChanges() Then Return 0
         Dim list = Adapters().Where(Function(a) a IsNot Nothing).ToList()
-        Dim states = If(UpdateOrder = UpdateOrderOption.InsertUpdateDelete,
-                        {DataRowState.Added, DataRowState.Modified}, {DataRowState.Modified, DataRowState.Added})
         Dim result = 0
-        For Each state In states
+        For Each state In {DataRowState.Added, DataRowState.Modified}
             For Each a In list
                 result += a.Update(a.Rows(dataSet, state))
             Next
@@ -131,10 +124,6 @@ End Class
 
 Namespace dakotaTableAdapters
     Public Class TalkIndexTableAdapter
-        Inherits NpgsqlTableAdapter
-        Public Sub New()
-            MyBase.New("TalkIndex", Nothing, {}, "Name", "Element", "Talk", "Hit", "Pintch", "Call")
-        End Sub
     End Class
 
     Public Class DelphinariatsTableAdapter
@@ -157,7 +146,7 @@ Namespace dakotaTableAdapters
         Public Property MembersTableAdapter As MembersTableAdapter
         Public Property TalkIndexTableAdapter As TalkIndexTableAdapter
         Protected Overrides Function Adapters() As NpgsqlTableAdapter()
-            Return {DelphinariatsTableAdapter, MembersTableAdapter, TalkIndexTableAdapter}
+            Return {DelphinariatsTableAdapter, MembersTableAdapter}
         End Function
     End Class
 End Namespace

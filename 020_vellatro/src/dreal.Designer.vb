@@ -19,6 +19,10 @@ Partial Class dreal
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
         Me.NameTextBox = New System.Windows.Forms.TextBox()
         Me.NachnameTextBox = New System.Windows.Forms.TextBox()
         Me.InternalNummberTextBox = New System.Windows.Forms.TextBox()
@@ -26,23 +30,62 @@ Partial Class dreal
         Me.OK_Button = New System.Windows.Forms.Button()
         Me.Cancel_Button = New System.Windows.Forms.Button()
         Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "Name:"
+        '
+        'NameTextBox
+        '
+        Me.NameTextBox.Location = New System.Drawing.Point(120, 12)
         Me.NameTextBox.Name = "NameTextBox"
+        Me.NameTextBox.Size = New System.Drawing.Size(200, 20)
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(12, 41)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Text = "Nachname:"
+        '
+        'NachnameTextBox
+        '
+        Me.NachnameTextBox.Location = New System.Drawing.Point(120, 38)
         Me.NachnameTextBox.Name = "NachnameTextBox"
+        Me.NachnameTextBox.Size = New System.Drawing.Size(200, 20)
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(12, 67)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "Internal Nummber:"
+        '
+        'InternalNummberTextBox
+        '
+        Me.InternalNummberTextBox.Location = New System.Drawing.Point(120, 64)
         Me.InternalNummberTextBox.Name = "InternalNummberTextBox"
+        Me.InternalNummberTextBox.Size = New System.Drawing.Size(200, 20)
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(12, 93)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Text = "Bild (Datei):"
+        '
+        'BildTextBox
+        '
+        Me.BildTextBox.Location = New System.Drawing.Point(120, 90)
         Me.BildTextBox.Name = "BildTextBox"
-        Dim y As Integer = 12
-        For Each pair In {New With {.Text = "Name:", .Box = Me.NameTextBox}, New With {.Text = "Nachname:", .Box = Me.NachnameTextBox},
-                          New With {.Text = "Internal Nummber:", .Box = Me.InternalNummberTextBox}, New With {.Text = "Bild (Datei):", .Box = Me.BildTextBox}}
-            Me.Controls.Add(New System.Windows.Forms.Label With {.Text = pair.Text, .Location = New System.Drawing.Point(12, y + 3), .AutoSize = True})
-            pair.Box.Location = New System.Drawing.Point(120, y)
-            pair.Box.Size = New System.Drawing.Size(200, 20)
-            Me.Controls.Add(pair.Box)
-            y += 26
-        Next
+        Me.BildTextBox.Size = New System.Drawing.Size(200, 20)
         '
         'OK_Button
         '
-        Me.OK_Button.Location = New System.Drawing.Point(164, y + 4)
+        Me.OK_Button.Location = New System.Drawing.Point(164, 120)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(75, 23)
         Me.OK_Button.Text = "OK"
@@ -50,7 +93,7 @@ Partial Class dreal
         'Cancel_Button
         '
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Cancel_Button.Location = New System.Drawing.Point(245, y + 4)
+        Me.Cancel_Button.Location = New System.Drawing.Point(245, 120)
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(75, 23)
         Me.Cancel_Button.Text = "Abbrechen"
@@ -59,7 +102,15 @@ Partial Class dreal
         '
         Me.AcceptButton = Me.OK_Button
         Me.CancelButton = Me.Cancel_Button
-        Me.ClientSize = New System.Drawing.Size(334, y + 40)
+        Me.ClientSize = New System.Drawing.Size(334, 156)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.NameTextBox)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.NachnameTextBox)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.InternalNummberTextBox)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.BildTextBox)
         Me.Controls.Add(Me.OK_Button)
         Me.Controls.Add(Me.Cancel_Button)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -74,6 +125,10 @@ Partial Class dreal
     Friend WithEvents NachnameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents InternalNummberTextBox As System.Windows.Forms.TextBox
     Friend WithEvents BildTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
 End Class

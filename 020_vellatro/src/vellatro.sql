@@ -1,7 +1,5 @@
 -- Schema of 020 vellatro on PostgreSQL: the tables of the typed DataSets dakota, delphinarait_manager_elvizo
 -- and govermant_poeple (dbo.gov_names as dreal_trigger maps it). Safe to run again.
-CREATE TABLE IF NOT EXISTS "TalkIndex" ("Name" varchar(100), "Element" varchar(100), "Talk" varchar(100),
-  "Hit" varchar(100), "Pintch" varchar(100), "Call" varchar(100));
 CREATE TABLE IF NOT EXISTS "Delphinariats" ("Delphinariat" varchar(100) NOT NULL, "InternalID" varchar(100) NOT NULL,
   "DelphinariatAddress" varchar(100), PRIMARY KEY ("Delphinariat", "InternalID"));
 CREATE TABLE IF NOT EXISTS "Members" ("Name" varchar(100), "Nachname" varchar(100), "Delphinariat" varchar(100),

@@ -8,12 +8,13 @@ Imports Quavevo.Networking.BeldatixNet.Protocolls.ValrebexQuavevoAdvanceServeric
 ' The node's port is one setting for the whole process, so these tests run one after the other.
 <CollectionDefinition("BeldatixNet node", DisableParallelization:=True)>
 Public Class BeldatixNetNodeCollection
-    ''' <summary>Starts a stand-in node on a free port of 127.0.0.1 and points the BeldatixNetPort setting at it.</summary>
+    ''' <summary>Starts a stand-in node on a free port of 127.0.0.1 and points the BeldatixNetPort and AlkaNetServer settings at it.</summary>
     Public Shared Function StartNode() As Node
         Dim node As New Node(0, New Dictionary(Of String, String) From {{"alice", "secret"}})
         node.Start()
         Dim settings = GetType(NetworkConnection).Assembly.GetType("Quavevo.Networking.BeldatixNet.My.MySettings").GetProperty("Default").GetValue(Nothing)
         CType(settings, ApplicationSettingsBase)("BeldatixNetPort") = node.Port
+        CType(settings, ApplicationSettingsBase)("AlkaNetServer") = "127.0.0.1"
         Return node
     End Function
 End Class
@@ -45,7 +46,6 @@ Public Class BeldatixNetTests
     Private Class OpenQuery
         Inherits AlkaNetquery
         Public Function Query() As NetworkConnection
-            Server = "127.0.0.1"
             QueryAlkaNet("10.0.0.1", "AlkaNet", "start")
             Return NetworkManager.DefaultConnection
         End Function

@@ -68,4 +68,57 @@ Public Class IxvevoTests
             f.Close()
         End Using
     End Sub
+
+    ' 024-1: the editor, opened as an MDI child, colours a Velvevia keyword in its KeyColor.
+    <Fact>
+    Public Sub SoldabexRensatroColoursKeyword()
+        Using main As New Form With {.IsMdiContainer = True}, f As New SoldabexRensatro With {.MdiParent = main}
+            main.Show()
+            f.Show()
+            Dim box = CType(f.Controls.Find("YashBox1", True)(0), YASH.YASHBox)
+            box.Text = "velvevia 1"
+            Application.DoEvents()
+            Dim rtb = box.Controls.OfType(Of RichTextBox)().Single()
+            rtb.Select(0, 1)
+            Assert.Equal(Color.Red.ToArgb(), rtb.SelectionColor.ToArgb())
+        End Using
+    End Sub
+
+    ' 024-4: Form1, opened as an MDI child, shows what `netstat -b` writes (Linux's netstat has no -b: nothing).
+    <Fact>
+    Public Sub Form1ShowsNetstatOutput()
+        Dim netstat = Process.Start(New ProcessStartInfo("netstat", "-b") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Dim expected = netstat.StandardOutput.ReadToEnd()
+        netstat.WaitForExit()
+        Using main As New Form With {.IsMdiContainer = True}, f As New Global.Quavevo.BeldeVia.ixvevo.GUI.Forms.Form1 With {.MdiParent = main}
+            main.Show()
+            f.Show()
+            Assert.Equal(expected, f.Controls.Find("RichTextBox1", True)(0).Text)
+        End Using
+    End Sub
+
+    ' 024-6: lo1 opens as a dialog and lists its 19 subsystems with N/A values.
+    <Fact>
+    Public Sub Lo1ListsSubsystems()
+        Dim rows As String() = Nothing
+        Using f As New lo1
+            AddHandler f.Shown, Sub()
+                                    rows = CType(f.Controls.Find("ListView1", True)(0), ListView).Items.Cast(Of ListViewItem)().Select(Function(it) it.Text & "|" & it.SubItems(1).Text).ToArray()
+                                    f.Close()
+                                End Sub
+            f.ShowDialog()
+        End Using
+        Assert.Equal(19, rows.Length)
+        Assert.Equal("Vertex Shrader|N/A", rows(0))
+    End Sub
+
+    ' 024-7: HeadMime opens as a dialog and its OK closes it.
+    <Fact>
+    Public Sub HeadMimeOkClosesDialog()
+        Using f As New HeadMime
+            AddHandler f.Shown, Sub() CType(f.Controls.Find("OK_Button", True)(0), Button).PerformClick()
+            f.ShowDialog()
+            Assert.False(f.Visible)
+        End Using
+    End Sub
 End Class
