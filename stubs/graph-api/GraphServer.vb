@@ -125,7 +125,7 @@ Public Class GraphServer
         If path(0) = "debug_token" Then
             Dim owner As String = Nothing
             Dim valid = _tokens.TryGetValue(If(query("input_token"), ""), owner)
-            Return _json.Serialize(New With {.data = New With {.app_id = "graph-stand-in", .user_id = owner, .is_valid = valid, .expires_at = 0, .scopes = If(valid, {"publish_actions", "user_photos", "user_posts", "manage_pages"}, {})}})
+            Return _json.Serialize(New With {.data = New With {.user_id = owner, .is_valid = valid}})
         End If
         Dim self As String = Nothing
         If Not _tokens.TryGetValue(If(If(form("access_token"), query("access_token")), ""), self) Then
@@ -153,7 +153,7 @@ Public Class GraphServer
             Case "accounts"
                 Return List(owned.Where(Function(o) o("_kind").Equals("page")).Select(Function(o) New Dictionary(Of String, Object) From {
                     {"id", o("id")}, {"name", o("name")}, {"category", o("category")}, {"access_token", o("_token")},
-                    {"perms", {"ADMINISTER", "EDIT_PROFILE", "CREATE_CONTENT"}}, {"category_list", {New With {.id = "cat_" & o("category").ToString(), .name = o("category")}}}}))
+                    {"category_list", {New With {.id = "cat_" & o("category").ToString(), .name = o("category")}}}}))
         End Select
         status = 404 : Return _json.Serialize(New With {.error = New With {.message = "Unknown edge " & path(1), .code = 2500}})
     End Function
@@ -197,10 +197,7 @@ Public Class GraphServer
         Dim hits = _places.Where(Function(p) _objects(p)("name").ToString().IndexOf(q, StringComparison.OrdinalIgnoreCase) >= 0).ToList()
         Dim start = If(after Is Nothing, 0, BitConverter.ToInt32(Convert.FromBase64String(after), 0))
         Dim page = hits.Skip(start).Take(PageSize).Select(Function(p) Shown(_objects(p))).ToArray()
-        Dim cursors = New With {.before = Convert.ToBase64String(BitConverter.GetBytes(start)), .after = Convert.ToBase64String(BitConverter.GetBytes(start + page.Length))}
-        If start + page.Length < hits.Count Then
-            Return _json.Serialize(New With {.data = page, .paging = New With {.cursors = cursors, .next = $"{BaseAddress}/search?q={Uri.EscapeDataString(q)}&type=place&after={Uri.EscapeDataString(cursors.after)}"}})
-        End If
+        Dim cursors = New With {.after = Convert.ToBase64String(BitConverter.GetBytes(start + page.Length))}
         Return _json.Serialize(New With {.data = page, .paging = New With {.cursors = cursors}})
     End Function
 

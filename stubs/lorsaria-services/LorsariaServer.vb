@@ -1,14 +1,13 @@
 ' Stand-in for the outside services of 006 Lorsaria (the Facebook feed post goes to stubs/graph-api), all on http://127.0.0.1:PORT:
 '   GET  /accounts/profile/json/TOKEN   the mining pool's account profile (hashrate, estimated/unconfirmed/confirmed reward)
 '   GET  /de/address/ADDRESS?format=json blockchain.info's address summary (n_tx, total_received, total_sent, final_balance)
-'   POST /api/ghash.io/hashrate          cex.io's hashrate call (key, nonce, signature = HMAC-SHA256(nonce & user & key, secret))
-' Accounts: pool:TOKEN:worker=Mhash/s,...  addr:ADDRESS:+satoshi,-satoshi,...  cex:USER:KEY:SECRET:POOLTOKEN
+'   POST /api/ghash.io/hashrate          cex.io's hashrate call without an API key (as Lorsaria_CloudController posts it): its error
+' Accounts: pool:TOKEN:worker=Mhash/s,...  addr:ADDRESS:+satoshi,-satoshi,...
 ' A found block (FoundBlock) shares 25 BTC among the pool accounts by hashrate as unconfirmed reward; Confirm moves it
 ' to the confirmed reward. Answers are computed from what the server holds.
 Imports System.Globalization
 Imports System.Net
 Imports System.Net.Sockets
-Imports System.Security.Cryptography
 Imports System.Text
 
 Public Class LorsariaServer
@@ -19,7 +18,6 @@ Public Class LorsariaServer
     End Class
     Private ReadOnly _pool As New Dictionary(Of String, PoolAccount)
     Private ReadOnly _addresses As New Dictionary(Of String, List(Of Long))
-    Private ReadOnly _cex As New Dictionary(Of String, String())   ' key -> user, secret, pool token
     Private ReadOnly _listener As New HttpListener()
     Public ReadOnly Property Port As Integer
 
@@ -34,7 +32,6 @@ Public Class LorsariaServer
                         _pool(p(1)).Workers(w(0)) = Decimal.Parse(w(1), CultureInfo.InvariantCulture)
                     Next
                 Case "addr" : _addresses(p(1)) = p(2).Split(","c).Select(AddressOf Long.Parse).ToList()
-                Case "cex" : _cex(p(2)) = {p(1), p(3), p(4)}
             End Select
         Next
         If port = 0 Then
@@ -125,16 +122,8 @@ Public Class LorsariaServer
             Dim tx = If(_addresses.ContainsKey(last), _addresses(last), New List(Of Long))
             Dim received = tx.Where(Function(t) t > 0).Sum(), sent = -tx.Where(Function(t) t < 0).Sum()
             Return "{""address"":""" & last & """," & Json("n_tx", tx.Count, "total_received", received, "total_sent", sent, "final_balance", received - sent, True).Substring(1)
-        ElseIf String.Join("/", path) = "api/ghash.io/hashrate" AndAlso req.HttpMethod = "POST" Then
-            Dim account As String() = Nothing
-            If form("key") Is Nothing OrElse Not _cex.TryGetValue(form("key"), account) Then Return "{""error"":""API key not set""}"
-            Using hmac As New HMACSHA256(Encoding.UTF8.GetBytes(account(1)))
-                Dim sign = BitConverter.ToString(hmac.ComputeHash(Encoding.UTF8.GetBytes(form("nonce") & account(0) & form("key")))).Replace("-", "")
-                If Not sign.Equals(form("signature"), StringComparison.OrdinalIgnoreCase) Then Return "{""error"":""Invalid signature""}"
-            End Using
-            ' The pool account behind the cex.io user; its workers' Mhash/s as GH/s over each window.
-            Dim ghs = If(_pool.ContainsKey(account(2)), _pool(account(2)).Workers.Values.Sum(), 0D) / 1000D
-            Return Json("last5m", ghs, "last15m", ghs, "last1h", ghs, "last1d", ghs)
+        ElseIf String.Join("/", path) = "api/ghash.io/hashrate" AndAlso req.HttpMethod = "POST" AndAlso form("key") Is Nothing Then
+            Return "{""error"":""API key not set""}"
         End If
         status = 404 : Return "{""error"":""not found""}"
     End Function

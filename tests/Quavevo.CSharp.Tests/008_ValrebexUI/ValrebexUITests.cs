@@ -92,5 +92,24 @@ namespace Quavevo.CSharp.Tests
                 Assert.Equal(Color.Lime, f.Get<Button>("Button17").BackColor);
             }
         }
+
+        // 008-4: the Tranvier Network tab's ShapeContainer holds its five lines and paints them.
+        [Fact]
+        public void TranvierNetworkTabDrawsItsLines()
+        {
+            using (var f = new Panel("G2/G1"))
+            {
+                f.Get<TabControl>("TabControl1").SelectedTab = f.Get<TabPage>("TabPage5");
+                Application.DoEvents();
+                var c = f.Get<Microsoft.VisualBasic.PowerPacks.ShapeContainer>("ShapeContainer2");
+                var line = c.Shapes.OfType<Microsoft.VisualBasic.PowerPacks.LineShape>().Single(l => l.Name == "LineShape8");
+                Assert.Equal(5, c.Shapes.OfType<Microsoft.VisualBasic.PowerPacks.LineShape>().Count());
+                using (var bmp = new Bitmap(c.Width, c.Height))
+                {
+                    c.DrawToBitmap(bmp, new Rectangle(Point.Empty, c.Size));
+                    Assert.Equal(line.BorderColor.ToArgb(), bmp.GetPixel((line.X1 + line.X2) / 2, line.Y1).ToArgb());
+                }
+            }
+        }
     }
 }

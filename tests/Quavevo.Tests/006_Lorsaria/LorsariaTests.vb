@@ -108,6 +108,14 @@ Public Class LorsariaTests
     End Sub
 
     <Fact>
+    Public Sub CloudControllerPostsToTheHashrateCall()
+        Dim server = Start()
+        ' Its fixed body carries no API key: the stand-in answers cex.io's error with 200; a refused call would throw.
+        Assert.Null(Record.Exception(Sub() Call New Lorsaria_CloudController().GetData()))
+        server.Stop()
+    End Sub
+
+    <Fact>
     Public Sub ProtocolHandlerFillsTheLorsariaScreen()
         Dim ui As New Global.Quavevo.Melmetec.Lorsaria.Bitcoin.Mining.Lorsaria
         ui.Show()

@@ -17,9 +17,6 @@ Namespace Facebook.DataModel
     <DataContract()> _
     Public Class FacebookPagingCursors
         <DataMember()> _
-        Public Property before As String
-
-        <DataMember()> _
         Public Property after As String
     End Class
 
@@ -27,9 +24,6 @@ Namespace Facebook.DataModel
     Public Class FacebookPagingObject
         <DataMember()> _
         Public Property cursors As FacebookPagingCursors
-
-        <DataMember()> _
-        Public Property [next] As String
     End Class
 
     <DataContract()> _
@@ -87,14 +81,6 @@ Namespace Facebook.DataModel
 
     <DataContract()> _
     Public Class PageParkingObject
-        <DataMember()> _
-        Public Property street As Integer
-
-        <DataMember()> _
-        Public Property lot As Integer
-
-        <DataMember()> _
-        Public Property valet As Integer
     End Class
 
     <DataContract()> _
@@ -116,18 +102,9 @@ Namespace Facebook.DataModel.DisgonticDataObjects
     <DataContract()> _
     Public Class AccessTokenDebugData
         <DataMember()> _
-        Public Property app_id As String
-
-        <DataMember()> _
         Public Property user_id As String
 
         <DataMember()> _
         Public Property is_valid As Boolean
-
-        <DataMember()> _
-        Public Property expires_at As Long
-
-        <DataMember()> _
-        Public Property scopes As String()
     End Class
 End Namespace
