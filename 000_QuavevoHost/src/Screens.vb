@@ -4,6 +4,7 @@ Partial Public Class MainForm
         AddControl("003 Quavevo", "GraphControl", Function() New Quavevo.UI.Controlls.GraphControl With {.Graph = TreeOfLifeGraph()})
         AddControl("003 Quavevo", "DoppelHelix", Function() New Quavevo.UI.Controlls.DoppelHelix)
         AddControl("003 Quavevo", "IluminatiPhyramid", Function() New Quavevo.UI.Controlls.IluminatiPhyramid)
+        AddControl("017 Sysavex", "WareHouseXDCube (WPF)", Function() New System.Windows.Forms.Integration.ElementHost With {.Child = New Quavevo.BeldeVia.Sysavex.WareHouseXDCube})
         AddScreen("004 Valrebex Weldedex", "Weldedex", Function() New Quavevo.Valrebex.Weldedex.WeldedexWindow, True)
         AddScreen("004 Valrebex Weldedex", "Neue Verhaltensanalyse", Function() New Quavevo.Valrebex.Weldedex.Verhaltensanalyse_NewEntry, True)
         AddScreen("001 BeldeVia", "Velvevia Controll Therminal", Function() New Quavevo.BeldeVia.controll_frame)
