@@ -40,6 +40,11 @@ Public Module UiHelper
         End While
     End Sub
 
+    ''' <summary>A designer field of a form or control (Friend in its assembly).</summary>
+    Public Function Field(Of T)(owner As Object, name As String) As T
+        Return CType(owner.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(owner), T)
+    End Function
+
     Public Sub ShowClosingMessageBoxes(f As Form)
         AnswerBoxes(AddressOf f.Show)
     End Sub

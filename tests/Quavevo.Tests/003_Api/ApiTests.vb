@@ -11,8 +11,7 @@ Public Class ApiTests
     Private Shared Function Start(Optional login As Boolean = True) As ValrebexQuavevoAPI
         Dim server As New ApiServer(0, {"alice:secret:admin,editor"})
         server.Start()
-        Dim settings = GetType(APIClient).Assembly.GetType("Quavevo.My.MySettings").GetProperty("Default").GetValue(Nothing)
-        CType(settings, ApplicationSettingsBase)("ApiBaseAddress") = server.BaseAddress
+        PartSettings.Of(GetType(APIClient))("ApiBaseAddress") = server.BaseAddress
         Thread.CurrentPrincipal = New GenericPrincipal(New GenericIdentity(""), {})
         Dim api As New ValrebexQuavevoAPI()
         If login Then Assert.True(api.Login("alice", "secret"))

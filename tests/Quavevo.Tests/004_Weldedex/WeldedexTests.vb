@@ -15,11 +15,6 @@ Public Class WeldedexTests
         Return f
     End Function
 
-    ''' <summary>A designer field of a form (Friend in its assembly).</summary>
-    Private Shared Function Field(Of T)(f As Form, name As String) As T
-        Return CType(f.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), T)
-    End Function
-
     Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function

@@ -13,7 +13,7 @@ Public Class LorsariaTests
         Dim server As New LorsariaServer(0, {"pool:tok:w1=300,w2=100", "pool:other:w=600",
                                              "addr:1Small:+5000,-2000", "addr:1Large:+5000000000,+1000"})
         server.Start()
-        Dim settings = CType(GetType(LorsariaSetup).Assembly.GetType("Quavevo.Melmetec.Lorsaria.Bitcoin.Mining.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+        Dim settings = PartSettings.Of(GetType(LorsariaSetup))
         settings("PoolBaseAddress") = server.BaseAddress
         settings("BlockchainBaseAddress") = server.BaseAddress
         settings("CexBaseAddress") = server.BaseAddress
@@ -34,10 +34,6 @@ Public Class LorsariaTests
         Dim f As New LorsariaMiningUI With {.MdiParent = main}
         f.Show()
         Return f
-    End Function
-
-    Private Shared Function Field(Of T)(f As Object, name As String) As T
-        Return CType(f.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), T)
     End Function
 
     Private Shared Sub Tick(f As LorsariaMiningUI)
@@ -80,7 +76,7 @@ Public Class LorsariaTests
         Dim graph As New GraphServer(0)
         graph.AddAccount("alice", "fbtoken")
         graph.Start()
-        CType(GetType(QuavevoController).Assembly.GetType("Quavevo.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)("GraphBaseAddress") = graph.BaseAddress
+        PartSettings.Of(GetType(QuavevoController))("GraphBaseAddress") = graph.BaseAddress
         Dim f = MiningUI("lorsaria.SetupMode=static" & vbLf & "lorsaria.AccesToken=tok" & vbLf & "lorsaria.UpdateIntervall=10000" & vbLf & "lorsaria.AutoUpdateFacebook=autoUpdate")
         Assert.False(Field(Of Panel)(f, "Panel1").Enabled)
         Assert.Equal(10000, Field(Of Timer)(f, "UpdateModule").Interval)

@@ -13,7 +13,7 @@ Public Class ZyclonHTests
     Public Sub New()
         server.AddAccount("anna", "tok-anna")
         server.Start()
-        Dim settings = CType(GetType(FacebookClient).Assembly.GetType("Quavevo.ZyclonH.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+        Dim settings = PartSettings.Of(GetType(FacebookClient))
         settings("GraphBaseAddress") = server.BaseAddress
         settings("OEmbedAddress") = server.OEmbedAddress
     End Sub
@@ -56,10 +56,10 @@ Public Class ZyclonHTests
         AddHandler f.InnerClient.Account.FacebookUploadProgessChange, Sub(s, e) progress += 1
         AddHandler f.InnerClient.Account.FacebookUploadFertig, Sub(s, e) done = e
         f.Show()
-        Dim dialog = CType(f.GetType().GetProperty("OpenFileDialog1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), OpenFileDialog)
+        Dim dialog = UiHelper.Field(Of OpenFileDialog)(f, "OpenFileDialog1")
         dialog.InitialDirectory = dir : dialog.FileName = file
         UiHelper.AnswerBoxes(Sub() f.Open())
-        CType(f.GetType().GetProperty("RichTextBox1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), RichTextBox).Text = "Sommer am See"
+        UiHelper.Field(Of RichTextBox)(f, "RichTextBox1").Text = "Sommer am See"
         f.Save()
         Dim until = Date.Now.AddSeconds(10)
         While done Is Nothing AndAlso Date.Now < until

@@ -12,9 +12,9 @@ Public Class BeldatixNetNodeCollection
     Public Shared Function StartNode() As Node
         Dim node As New Node(0, New Dictionary(Of String, String) From {{"alice", "secret"}})
         node.Start()
-        Dim settings = GetType(NetworkConnection).Assembly.GetType("Quavevo.Networking.BeldatixNet.My.MySettings").GetProperty("Default").GetValue(Nothing)
-        CType(settings, ApplicationSettingsBase)("BeldatixNetPort") = node.Port
-        CType(settings, ApplicationSettingsBase)("AlkaNetServer") = "127.0.0.1"
+        Dim settings = PartSettings.Of(GetType(NetworkConnection))
+        settings("BeldatixNetPort") = node.Port
+        settings("AlkaNetServer") = "127.0.0.1"
         Return node
     End Function
 End Class
