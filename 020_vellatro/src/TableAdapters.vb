@@ -24,6 +24,7 @@ Public MustInherit Class NpgsqlTableAdapter
         _identity = identity
         Dim q As Func(Of String, String) = Function(n) """" & n.Replace(".", """.""") & """"
         Dim pname As Func(Of String, String) = Function(n) "@" & n.ToLowerInvariant()
+        Dim original As Func(Of String, String) = Function(k) "@original_" & k.ToLowerInvariant()
         Dim written = columns.Where(Function(c) c <> identity).ToArray()
         Dim connection As New NpgsqlConnection(My.Settings.vellatroConnectionString)
         _adapter = New NpgsqlDataAdapter("SELECT " & String.Join(", ", columns.Select(q)) & " FROM " & q(table), connection)
@@ -33,13 +34,13 @@ Public MustInherit Class NpgsqlTableAdapter
         _adapter.InsertCommand.UpdatedRowSource = If(identity Is Nothing, UpdateRowSource.None, UpdateRowSource.FirstReturnedRecord)
         AddParameters(_adapter.InsertCommand, written, DataRowVersion.Current, pname)
         If keys.Length > 0 Then
-            Dim where = " WHERE " & String.Join(" AND ", keys.Select(Function(k) q(k) & " = @original_" & k.ToLowerInvariant()))
+            Dim where = " WHERE " & String.Join(" AND ", keys.Select(Function(k) q(k) & " = " & original(k)))
             _adapter.UpdateCommand = New NpgsqlCommand("UPDATE " & q(table) & " SET " &
                 String.Join(", ", written.Select(Function(c) q(c) & " = " & pname(c))) & where, connection)
             AddParameters(_adapter.UpdateCommand, written, DataRowVersion.Current, pname)
-            AddParameters(_adapter.UpdateCommand, keys, DataRowVersion.Original, Function(k) "@original_" & k.ToLowerInvariant())
+            AddParameters(_adapter.UpdateCommand, keys, DataRowVersion.Original, original)
             _adapter.DeleteCommand = New NpgsqlCommand("DELETE FROM " & q(table) & where, connection)
-            AddParameters(_adapter.DeleteCommand, keys, DataRowVersion.Original, Function(k) "@original_" & k.ToLowerInvariant())
+            AddParameters(_adapter.DeleteCommand, keys, DataRowVersion.Original, original)
         End If
         AddHandler _adapter.RowUpdating, AddressOf Adapter_RowUpdating
         AddHandler _adapter.RowUpdated, AddressOf Adapter_RowUpdated

@@ -668,7 +668,6 @@ Partial Public Class GraphControl
         Me.Zoom = Math.Min(w / wb.Width, h / wb.Height)
         CenterGraphToViewport()
         UpdateScrollBars()
-        Invalidate()
     End Sub
 
     Protected Overrides Sub OnResize(e As EventArgs)
