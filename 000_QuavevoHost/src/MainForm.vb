@@ -25,6 +25,8 @@ Public Class MainForm
         MainMenu.LayoutStyle = ToolStripLayoutStyle.Flow
         MainMenuStrip = MainMenu
         Controls.Add(MainMenu)
+        ' Every part writes to the one shared log writer: each line goes to the file at once.
+        My.Application.Log.DefaultFileLogWriter.AutoFlush = True
         Controller = New QuavevoController(My.Application.Info.DirectoryPath)
         QuavevoToolset.LocalController = Controller
         ' The Facebook token the configuration holds is the one the program posts with.
@@ -40,7 +42,11 @@ Public Class MainForm
         Plugins.Execute()
         For Each app As QuavevoApplication In Plugins.ApplicationsManager.Applications
             Dim ui As Form = app.UI
-            AddItem("Integration", app.Meta.Name, Sub() ShowScreen(ui))
+            ' A screen the user closed is disposed: the entry opens a new one of its type.
+            AddItem("Integration", app.Meta.Name, Sub()
+                                                      If ui.IsDisposed Then ui = CType(Activator.CreateInstance(ui.GetType()), Form)
+                                                      ShowScreen(ui)
+                                                  End Sub)
         Next
     End Sub
 

@@ -8,7 +8,6 @@ Public Class MatrixCryptoRandom
     Private ReadOnly jhGenerator As RandomNumberGenerator = RandomNumberGenerator.Create()
 
     Public Function [Next](min As Integer, max As Integer) As Integer
-        If max < min Then Throw New ArgumentOutOfRangeException(NameOf(max))
         Return CInt(min + Math.Floor(NextDouble() * (CLng(max) - min + 1)))
     End Function
 

@@ -1,5 +1,4 @@
 Imports System.Security.Principal
-Imports Quavevo.DTO
 
 ''' <summary>
 ''' Identity built from token claims; it counts as authenticated only when the claims carry a

@@ -74,8 +74,8 @@ Public Class ValrebexQuavevoFileComponent
             If _do Then
                 ' Disposing the container also disposes every page that was added to it.
                 components.Dispose()
-                File?.Close()
-                File?.Dispose()
+                File.Close()
+                File.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)
@@ -197,10 +197,9 @@ Public Class ValrebexQuavevoFileComponent
                 '//Nächster offset
                 offset = offset + p.Length
             Next
-            ' Disposing the BinaryWriter also closes File, so the stream is no longer open after
-            ' saving. The whole file is rewritten.
+            ' The whole file is rewritten; File stays open, so it can be saved or served again.
             File.SetLength(0)
-            Using writer As New BinaryWriter(File)
+            Using writer As New BinaryWriter(File, System.Text.Encoding.UTF8, True)
                 '//Metadaten
                 writer.Write(headermagic)
                 writer.Write(ValrebexQuavevoTypeIdentifire)

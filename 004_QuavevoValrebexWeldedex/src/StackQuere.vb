@@ -17,5 +17,6 @@ Public Class StackQuere
     Sub Flush()
         For Each element As String In Quere
         Next
+        Quere.Kill()
     End Sub
 End Class

@@ -5,9 +5,6 @@
 Public Class AzureTenantAttribute
     Inherits Attribute
 
-    Public ReadOnly Property TenantId As String
-
     Public Sub New(tenantId As String)
-        Me.TenantId = tenantId
     End Sub
 End Class

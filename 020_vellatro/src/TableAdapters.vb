@@ -106,7 +106,6 @@ Public MustInherit Class NpgsqlTableAdapterManager
     Protected MustOverride Function Adapters() As NpgsqlTableAdapter()
 
     Public Overridable Function UpdateAll(ByVal dataSet As DataSet) As Integer
-        If dataSet Is Nothing Then Throw New ArgumentNullException("dataSet")
         If Not dataSet.HasChanges() Then Return 0
         Dim list = Adapters().Where(Function(a) a IsNot Nothing).ToList()
         Dim result = 0

@@ -20,6 +20,8 @@ Public Class LorsariaServer
     Private ReadOnly _addresses As New Dictionary(Of String, List(Of Long))
     Private ReadOnly _listener As New HttpListener()
     Public ReadOnly Property Port As Integer
+    ''' <summary>The bodies of cex.io's hashrate calls received, in order.</summary>
+    Public ReadOnly Property HashrateCalls As New List(Of String)
 
     ''' <summary>Port 0 takes a free port.</summary>
     Public Sub New(port As Integer, accounts As IEnumerable(Of String))
@@ -110,7 +112,8 @@ Public Class LorsariaServer
 
     Private Function Answer(req As HttpListenerRequest, ByRef status As Integer) As String
         Dim path = req.Url.AbsolutePath.Trim("/"c).Split("/"c)
-        Dim form = Web.HttpUtility.ParseQueryString(New IO.StreamReader(req.InputStream, Encoding.UTF8).ReadToEnd())
+        Dim body = New IO.StreamReader(req.InputStream, Encoding.UTF8).ReadToEnd()
+        Dim form = Web.HttpUtility.ParseQueryString(body)
         Dim last = Uri.UnescapeDataString(path.Last())
         If path.Length = 4 AndAlso String.Join("/", path.Take(3)) = "accounts/profile/json" Then
             If Not _pool.ContainsKey(last) Then status = 401 : Return "{""error"":""invalid token""}"
@@ -123,6 +126,7 @@ Public Class LorsariaServer
             Dim received = tx.Where(Function(t) t > 0).Sum(), sent = -tx.Where(Function(t) t < 0).Sum()
             Return "{""address"":""" & last & """," & Json("n_tx", tx.Count, "total_received", received, "total_sent", sent, "final_balance", received - sent, True).Substring(1)
         ElseIf String.Join("/", path) = "api/ghash.io/hashrate" AndAlso req.HttpMethod = "POST" AndAlso form("key") Is Nothing Then
+            HashrateCalls.Add(body)
             Return "{""error"":""API key not set""}"
         End If
         status = 404 : Return "{""error"":""not found""}"

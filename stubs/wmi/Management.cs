@@ -327,17 +327,9 @@ namespace System.Management
                 ? File.ReadAllLines("/etc/os-release").Where(l => l.StartsWith("PRETTY_NAME=")).Select(l => l.Substring(12).Trim('"')).FirstOrDefault()
                 : null;
             caption = caption ?? Environment.OSVersion.VersionString;
-            Func<string, ulong?> memInfo = k => File.Exists("/proc/meminfo")
-                ? File.ReadAllLines("/proc/meminfo").Where(l => l.StartsWith(k + ":")).Select(l => (ulong?)ulong.Parse(Regex.Match(l, @"\d+").Value)).FirstOrDefault()
-                : null;
             seed[DefaultNamespace + ":win32_operatingsystem"] = new List<Dictionary<string, object>>
             {
-                new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase)
-                {
-                    ["Name"] = caption, ["Caption"] = caption, ["Version"] = Environment.OSVersion.Version.ToString(),
-                    ["CSName"] = Environment.MachineName, ["OSArchitecture"] = Environment.Is64BitOperatingSystem ? "64-bit" : "32-bit",
-                    ["TotalVisibleMemorySize"] = memInfo("MemTotal"), ["FreePhysicalMemory"] = memInfo("MemFree"),
-                },
+                new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase) { ["Name"] = caption },
             };
             return seed;
         }

@@ -6,7 +6,7 @@ Namespace Valrebex.UI
     ''' (lines starting with # are comments), and the settings set while the program runs.
     ''' </summary>
     Public Class QuavevoController
-        Public Const ConfigFileName As String = "Quavevo.config"
+        Private Const ConfigFileName As String = "Quavevo.config"
         Private ReadOnly _values As New Dictionary(Of String, String)
 
         Public Sub New()

@@ -18,7 +18,7 @@ namespace Quavevo.CSharp.Tests
             {
                 string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
                 Directory.CreateDirectory(dir);
-                File.WriteAllText(Path.Combine(dir, QuavevoController.ConfigFileName), "VelveviaValue=" + mode + "\n");
+                File.WriteAllText(Path.Combine(dir, "Quavevo.config"), "VelveviaValue=" + mode + "\n");
                 Controller = new QuavevoController(dir);
                 Show();
                 Application.DoEvents();

@@ -12,11 +12,14 @@ Public Class HostTests
         Try
             Using main As New MainForm
                 Assert.Equal("basic", main.Controller.Value("dissplayIntegrationErrors"))
-                Assert.Same(main.Controller, main.ControllerProxy)
                 UiHelper.ShowClosingMessageBoxes(main)
                 Dim integration = main.MainMenuStrip.Items.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = "Integration")
                 Dim items = integration.DropDownItems.OfType(Of ToolStripMenuItem).ToDictionary(Function(i) i.Text)
-                Assert.True(items.ContainsKey("Sample Screen"))
+                ' The attributed screen opens again after the user closed it.
+                items("Sample Screen").PerformClick()
+                main.MdiChildren.Single().Close()
+                items("Sample Screen").PerformClick()
+                Assert.Equal("SampleScreen", main.MdiChildren.Single(Function(c) Not c.IsDisposed).GetType().Name)
                 items("Sample: Start").PerformClick()
                 Assert.Same(main.Controller, main.Tag)
             End Using

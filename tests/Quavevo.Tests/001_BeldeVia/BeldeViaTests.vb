@@ -17,15 +17,8 @@ Public Class BeldeViaTests
         Application.DoEvents()
     End Sub
 
-    ' My.Application (and its log) is one per thread, and Mono lets only one writer hold the log file:
-    ' the terminal closes its thread's writer when it is disposed.
-    Private Shared Function LogWriter() As Object
-        Return GetType(controll_frame).Assembly.GetType("Quavevo.BeldeVia.My.MyProject").GetProperty("Application", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing).Log.DefaultFileLogWriter
-    End Function
-
     Private Shared Function Terminal(ParamArray lines As String()) As String()
         Using f As New controll_frame
-            AddHandler f.Disposed, Sub() LogWriter().Close()
             f.Show()
             For Each l In lines
                 Enter(f, l)

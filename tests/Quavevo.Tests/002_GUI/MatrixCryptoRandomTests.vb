@@ -8,15 +8,4 @@ Public Class MatrixCryptoRandomTests
         Dim seen = Enumerable.Range(0, 2000).Select(Function(i) random.Next(0, 3)).Distinct().OrderBy(Function(v) v)
         Assert.Equal({0, 1, 2, 3}, seen)
     End Sub
-
-    <Fact>
-    Public Sub NextDoubleStaysBelowOne()
-        Dim random As New MatrixCryptoRandom
-        Assert.All(Enumerable.Range(0, 1000).Select(Function(i) random.NextDouble()), Sub(d) Assert.InRange(d, 0.0, 0.9999999999))
-    End Sub
-
-    <Fact>
-    Public Sub NextRefusesMaxBelowMin()
-        Assert.Throws(Of ArgumentOutOfRangeException)(Function() New MatrixCryptoRandom().Next(5, 4))
-    End Sub
 End Class

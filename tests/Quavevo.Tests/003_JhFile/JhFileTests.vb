@@ -21,6 +21,14 @@ Public Class JhFileTests
         Return file.Skip(dataStart + e(1)).Take(e(2)).ToArray()
     End Function
 
+    ' The bytes of a file that a component still holds open.
+    Private Shared Function ReadShared(path As String) As Byte()
+        Using s As New FileStream(path, FileMode.Open, FileAccess.Read, FileShare.ReadWrite), m As New MemoryStream
+            s.CopyTo(m)
+            Return m.ToArray()
+        End Using
+    End Function
+
     <Fact>
     Public Sub TextImageAndRawPagesRoundTripThroughAJhFile()
         Dim path = TempJh(), other = TempJh()
@@ -30,6 +38,9 @@ Public Class JhFileTests
         c.UpdateOrAddWhitePage("text", "Grüße")
         c.UpdateOrAddWhitePage("image", New Bitmap(2, 3))
         c.SaveFile(path)
+        ' The component keeps its file open: it saves again.
+        c.SaveFile()
+        c.Dispose()
         Dim saved = File.ReadAllBytes(path)
         Dim dataStart = saved.Length - {"raw", "text", "image"}.Sum(Function(k) Entry(saved, k)(2))
         Assert.Equal(CInt(ValrebexQuavevoEntityType.Text), Entry(saved, "text")(0))
@@ -62,7 +73,7 @@ Public Class JhFileTests
         c.UpdateOrAddWhitePage("c", 7, New Byte() {5})
         c.UpdateOrAddWhitePage("c", 0, New Byte() {6, 6})
         c.SaveFile(path)
-        Dim saved = File.ReadAllBytes(path)
+        Dim saved = ReadShared(path)
         Dim dataStart = saved.Length - {"a", "b", "c"}.Sum(Function(k) Entry(saved, k)(2))
         Assert.Equal("two", Text.Encoding.UTF8.GetString(PageBytes(saved, "a", dataStart)))
         Using img = Image.FromStream(New MemoryStream(PageBytes(saved, "b", dataStart)))
@@ -82,6 +93,7 @@ Public Class JhFileTests
         Assert.Equal({"a", "c"}, c.ListAllWhitePageKeys())
         Assert.Equal(7, Enumerable.Range(0, 9).Count(Function(i) c.Undo()))
         Assert.Empty(c.ListAllWhitePageKeys())
+        c.Dispose()
 
         Using loaded = ValrebexQuavevoFileComponent.LoadFile(path)
             loaded.UpdateOrAddWhitePage("d", "new")

@@ -18,6 +18,10 @@ Public Class ControlsTests
             Dim v = gc.Controls.OfType(Of VScrollBar).Single()
             ' The tree (about 400 x 750 world units) does not fit at zoom 1.
             Assert.True(v.Visible)
+            ' Zoomed in from a width where the horizontal bar was hidden, it has a range to scroll through at once.
+            f.ClientSize = New Size(640, 480)
+            gc.Zoom = 1.5F
+            Assert.True(h.Visible AndAlso h.Maximum - h.LargeChange + 1 > 0)
             gc.Zoom = 100
             Assert.Equal(gc.MaxZoom, gc.Zoom)
             gc.FitGraphToViewport()

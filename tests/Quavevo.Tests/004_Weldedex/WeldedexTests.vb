@@ -64,5 +64,10 @@ Public Class WeldedexTests
         Assert.Equal({"a", "c"}, q.ToArray())
         q.Kill()
         Assert.Empty(q)
+        ' StackQuere's Flush empties its queue.
+        Dim stack As New StackQuere
+        stack.Insert("a") : stack.Insert("b")
+        stack.Flush()
+        Assert.Empty(CType(GetType(StackQuere).GetField("Quere", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(stack), WeldedexQuere(Of String)))
     End Sub
 End Class

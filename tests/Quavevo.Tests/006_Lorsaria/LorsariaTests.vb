@@ -106,8 +106,8 @@ Public Class LorsariaTests
     <Fact>
     Public Sub CloudControllerPostsToTheHashrateCall()
         Dim server = Start()
-        ' Its fixed body carries no API key: the stand-in answers cex.io's error with 200; a refused call would throw.
-        Assert.Null(Record.Exception(Sub() Call New Lorsaria_CloudController().GetData()))
+        Call New Lorsaria_CloudController().GetData()
+        Assert.Equal({"This is a test that posts this string to a Web server."}, server.HashrateCalls)
         server.Stop()
     End Sub
 

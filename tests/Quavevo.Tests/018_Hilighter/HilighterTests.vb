@@ -2,8 +2,6 @@ Imports System.Reflection
 Imports Quavevo.BeldeVia.HilighterAnorexiaVX
 
 Public Class HilighterTests
-    ' My.Application (and its log) is one per thread, and Mono lets only one writer hold the log file: each
-    ' form closes its thread's writer when it is disposed.
     Private Shared Function LogWriter() As Object
         Dim app = GetType(Hilighter).Assembly.GetType("Quavevo.BeldeVia.HilighterAnorexiaVX.My.MyProject").GetProperty("Application", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Return app.Log.DefaultFileLogWriter
@@ -11,7 +9,6 @@ Public Class HilighterTests
 
     Private Shared Function Open() As Hilighter
         Dim f As New Hilighter
-        AddHandler f.Disposed, Sub() LogWriter().Close()
         f.Show()
         Application.DoEvents()
         Return f
@@ -59,13 +56,14 @@ Public Class HilighterTests
         End Using
     End Sub
 
-    ' 018-3: loading the form writes its marker line to the application's file log.
+    ' 018-3: loading the form writes its marker line to the program's file log while the program runs.
     <Fact>
     Public Sub LoadWritesLogMarker()
-        Using f = Open()
-            Dim log = LogWriter()
-            log.Close()
-            Assert.Contains("Treadh Of Finally", File.ReadAllText(log.FullLogFileName))
+        Using main As New Quavevo.Host.MainForm, log As New FileStream(LogWriter().FullLogFileName, FileMode.OpenOrCreate, FileAccess.Read, FileShare.ReadWrite)
+            log.Position = log.Length
+            Using f = Open()
+                Assert.Contains("Treadh Of Finally", New StreamReader(log).ReadToEnd())
+            End Using
         End Using
     End Sub
 End Class

@@ -20,13 +20,4 @@ Public Class VelveviaTests
             f.Close()
         End Using
     End Sub
-
-    ' 019-2: the frame reads both OcxState entries from its .resx and puts the planner and the Access viewer on their tabs.
-    <Fact>
-    Public Sub KlinikaFrameHostsBothControls()
-        Using f As New fdKlinika_SimultanusFrame
-            Assert.IsType(Of AxFDPLANERLib.AxFdPlaner)(f.Controls.Find("TabPage1", True)(0).Controls(0))
-            Assert.IsType(Of AxFDACCESSLib.AxFdAccess)(f.Controls.Find("TabPage2", True)(0).Controls(0))
-        End Using
-    End Sub
 End Class

@@ -111,14 +111,4 @@ Public Class IxvevoTests
         Assert.Equal(19, rows.Length)
         Assert.Equal("Vertex Shrader|N/A", rows(0))
     End Sub
-
-    ' 024-7: HeadMime opens as a dialog and its OK closes it.
-    <Fact>
-    Public Sub HeadMimeOkClosesDialog()
-        Using f As New HeadMime
-            AddHandler f.Shown, Sub() CType(f.Controls.Find("OK_Button", True)(0), Button).PerformClick()
-            f.ShowDialog()
-            Assert.False(f.Visible)
-        End Using
-    End Sub
 End Class

@@ -590,7 +590,7 @@ Partial Public Class GraphControl
                 ' The highest reachable Value is Maximum - LargeChange + 1, so this makes exactly
                 ' rangeX reachable. Example: view 483, range 200 gives Maximum 682 and top value
                 ' 200.
-                Me._HScrollBar.Maximum = rangeX + Me._HScrollBar.LargeChange - 1
+                Me._HScrollBar.Maximum = rangeX + Math.Max(10, view.Width) - 1
                 ' The bar position mirrors -pan; a pan of -120 puts the bar at 120.
                 Dim val As Integer = CInt(Math.Round(-_pan.X))
                 val = Me.ClampScrollValue(Me._HScrollBar, val)
@@ -604,7 +604,7 @@ Partial Public Class GraphControl
                 Me._VScrollBar.Minimum = 0
                 Me._VScrollBar.LargeChange = Math.Max(10, view.Height)
                 Me._VScrollBar.SmallChange = Math.Max(1, view.Height \ 10)
-                Me._VScrollBar.Maximum = rangeY + Me._VScrollBar.LargeChange - 1
+                Me._VScrollBar.Maximum = rangeY + Math.Max(10, view.Height) - 1
                 Dim val As Integer = CInt(Math.Round(-_pan.Y))
                 val = Me.ClampScrollValue(Me._VScrollBar, val)
                 If Me._VScrollBar.Value <> val Then Me._VScrollBar.Value = val

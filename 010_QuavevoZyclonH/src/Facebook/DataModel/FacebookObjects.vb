@@ -75,8 +75,6 @@ Namespace Facebook.DataModel
 
     <DataContract()> _
     Public Class FacebookWallCoverObject
-        <DataMember()> _
-        Public Property source As String
     End Class
 
     <DataContract()> _
