@@ -1,7 +1,8 @@
 // Stand-in for a BeldatixNet node (the outside server 012's NetworkConnection connects to on TCP port 2147).
 // Speaks its frames: one JSON BeldatixNetFrame a line, the inner message Base64. Answers jh-jenninet/jh-xcsr with
 // its server options, checks jh-xauth/login against the accounts it holds, relays jh-jenninet/payload frames to
-// the other connected clients, and sends Sivert alerts and server options on request.
+// the other connected clients, answers AlkaNet queries (valrebexobvovia/connection payloads) with the action and
+// data of the site asked for from the sites it holds, and sends Sivert alerts and server options on request.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -21,12 +22,14 @@ namespace BeldatixNetNode
 	{
 		readonly TcpListener listener;
 		readonly Dictionary<string, string> accounts;
+		readonly Dictionary<string, ValrebexObvoViaConnectionActonDataReturn> sites;
 		readonly Dictionary<StreamWriter, TcpClient> clients = new Dictionary<StreamWriter, TcpClient>();
 
-		public Node(int port, IDictionary<string, string> accounts)
+		public Node(int port, IDictionary<string, string> accounts, IDictionary<string, ValrebexObvoViaConnectionActonDataReturn> sites)
 		{
 			listener = new TcpListener(IPAddress.Loopback, port);
 			this.accounts = new Dictionary<string, string>(accounts);
+			this.sites = new Dictionary<string, ValrebexObvoViaConnectionActonDataReturn>(sites);
 		}
 
 		public int Port => ((IPEndPoint)listener.LocalEndpoint).Port;
@@ -86,7 +89,16 @@ namespace BeldatixNetNode
 							Send(w, "jh-xauth/loginresponse", Write(new LoginResponse { IsSuccessfull = ok, jhToken = ok ? Guid.NewGuid().ToString() : null }));
 							break;
 						case "jh-jenninet/payload":
-							Broadcast(frame.Type, Decode(frame.Message), w);
+							var payload = Read<BeldatixNetPayload>(Decode(frame.Message));
+							if (payload.Protocoll != "valrebexobvovia/connection")
+							{
+								Broadcast(frame.Type, Decode(frame.Message), w);
+								break;
+							}
+							var query = Read<ValrebexObvoViaConnectionNotifiycation>(payload.Payload);
+							if (query.TargetSite == null || !sites.TryGetValue(query.TargetSite, out var site))
+								site = new ValrebexObvoViaConnectionActonDataReturn { Action = "unknown", Data = query.TargetSite };
+							Send(w, frame.Type, Write(new BeldatixNetPayload { Protocoll = payload.Protocoll, Payload = Write(site) }));
 							break;
 					}
 				}

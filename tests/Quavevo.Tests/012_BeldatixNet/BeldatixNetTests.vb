@@ -8,9 +8,11 @@ Imports Quavevo.Networking.BeldatixNet.Protocolls.ValrebexQuavevoAdvanceServeric
 ' The node's port is one setting for the whole process, so these tests run one after the other.
 <CollectionDefinition("BeldatixNet node", DisableParallelization:=True)>
 Public Class BeldatixNetNodeCollection
-    ''' <summary>Starts a stand-in node on a free port of 127.0.0.1 and points the BeldatixNetPort and AlkaNetServer settings at it.</summary>
+    ''' <summary>Starts a stand-in node (account alice, site start.alka) on a free port of 127.0.0.1 and points the BeldatixNetPort and AlkaNetServer settings at it.</summary>
     Public Shared Function StartNode() As Node
-        Dim node As New Node(0, New Dictionary(Of String, String) From {{"alice", "secret"}})
+        Dim site As New ValrebexObvoViaConnectionActonDataReturn With {.Action = "open", .Data = "<h1>Start</h1>"}
+        Dim node As New Node(0, New Dictionary(Of String, String) From {{"alice", "secret"}},
+                             New Dictionary(Of String, ValrebexObvoViaConnectionActonDataReturn) From {{"start.alka", site}})
         node.Start()
         Dim settings = PartSettings.Of(GetType(NetworkConnection))
         settings("BeldatixNetPort") = node.Port
@@ -41,14 +43,6 @@ Public Class BeldatixNetTests
             Received = EvelinValue
             SendData("echo: " & EvelinValue)
         End Sub
-    End Class
-
-    Private Class OpenQuery
-        Inherits AlkaNetquery
-        Public Function Query() As NetworkConnection
-            QueryAlkaNet("10.0.0.1", "AlkaNet", "start")
-            Return NetworkManager.DefaultConnection
-        End Function
     End Class
 
     <Fact>
@@ -116,14 +110,14 @@ Public Class BeldatixNetTests
     End Sub
 
     <Fact>
-    Public Sub AlkaNetQueryConnectsToTheNode()
+    Public Sub AlkaNetQueryReturnsTheNodesAnswer()
         Dim node = BeldatixNetNodeCollection.StartNode()
         Try
-            Dim conn = New OpenQuery().Query()
-            Dim answered As Boolean = False
-            AddHandler conn.AuenificationChanged, Sub() answered = True
-            conn.Autentificate("alice", "secret")
-            Assert.True(SpinWait.SpinUntil(Function() answered, 5000))
+            Dim query As New AlkaNetquery()
+            Dim known As ValrebexObvoViaConnectionActonDataReturn = query.QueryAlkaNet("10.1.2.3", "AlkaNet Browser 2.0", "start.alka")
+            Assert.Equal("open", known.Action)
+            Assert.Equal("<h1>Start</h1>", known.Data)
+            Assert.Equal("unknown", query.QueryAlkaNet("10.1.2.3", "AlkaNet Browser 2.0", "nowhere.alka").Action)
         Finally
             node.Stop()
         End Try
