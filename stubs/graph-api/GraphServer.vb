@@ -1,8 +1,8 @@
 ' Stand-in for the Facebook Graph API (https://graph.facebook.com) and YouTube's oEmbed endpoint
 ' (https://www.youtube.com/oembed) that 010 ZyclonH calls. Listens on http://127.0.0.1:PORT/ and keeps in memory
-' accounts (name:token), the pages they manage (each with its own token), posts (user and page feeds, with place or
-' link), uploaded photos (the files are stored in UploadFolder), places (searched by name, paged with an "after"
-' cursor), token debug, and YouTube videos for oEmbed. Every answer is computed from what it holds.
+' accounts (name:token), the pages they manage (each with its own token) and their messages (the conversations edge),
+' posts (user and page feeds, with place or link), uploaded photos (the files are stored in UploadFolder), places
+' (searched by name, paged with an "after" cursor), token debug, and YouTube videos for oEmbed. Every answer is computed from what it holds.
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Text
@@ -66,6 +66,13 @@ Public Class GraphServer
         Dim o = NewObject("page", name)
         o("category") = category : o("can_post") = canPost : o("_owner") = _tokens(ownerToken) : o("_token") = pageToken
         _tokens(pageToken) = o("id").ToString()
+        Return o("id").ToString()
+    End Function
+
+    ''' <summary>A message to the page that acts with pageToken; its text is the name.</summary>
+    Public Function AddMessage(pageToken As String, text As String) As String
+        Dim o = NewObject("message", text)
+        o("_owner") = _tokens(pageToken)
         Return o("id").ToString()
     End Function
 
@@ -150,6 +157,8 @@ Public Class GraphServer
                 Return List(If(photos = 0, {}, {New Dictionary(Of String, Object) From {{"id", id & "_timeline"}, {"name", "Timeline Photos"}, {"count", photos}}}))
             Case "tagged_places"
                 Return List(owned.Where(Function(o) o.ContainsKey("place")).Select(Function(o) New Dictionary(Of String, Object) From {{"id", o("id")}, {"created_time", o("created_time")}, {"place", o("place")}}))
+            Case "conversations"
+                Return List(owned.Where(Function(o) o("_kind").Equals("message")).Reverse())
             Case "accounts"
                 Return List(owned.Where(Function(o) o("_kind").Equals("page")).Select(Function(o) New Dictionary(Of String, Object) From {
                     {"id", o("id")}, {"name", o("name")}, {"category", o("category")}, {"access_token", o("_token")},

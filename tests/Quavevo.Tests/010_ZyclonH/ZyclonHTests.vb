@@ -104,14 +104,18 @@ Public Class ZyclonHTests
     End Sub
 
     <Fact>
-    Public Sub ManagedPagePostsTextUnlessItMayNot()
+    Public Sub ManagedPagePostsTextUnlessItMayNotAndListsItsMessages()
         server.AddPage("tok-anna", "Baeckerei", "Food", "tok-page", True)
         server.AddPage("tok-anna", "Archiv", "Museum", "tok-closed", False)
+        server.AddMessage("tok-page", "Habt ihr Sonntag offen?")
         Dim pages = Connect().Account.Accounts.PageCollection
         Dim page = pages.First(Function(p) p.name = "Baeckerei").GetPage()
         Assert.Equal("Baeckerei", page.name)
         Assert.StartsWith(page.id & "_", page.PostText("Frische Brezeln").id)
-        Assert.Equal("jh-xfail", pages.First(Function(p) p.name = "Archiv").GetPage().PostText("x").id)
+        Assert.Equal("Habt ihr Sonntag offen?", page.Messages.data.Single().name)
+        Dim archive = pages.First(Function(p) p.name = "Archiv").GetPage()
+        Assert.Equal("jh-xfail", archive.PostText("x").id)
+        Assert.Empty(archive.Messages.data)
     End Sub
 
     <Fact>

@@ -108,7 +108,7 @@ Namespace Facebook.Magrathea
         ''' </summary>
         Public ReadOnly Property Messages As Messages
             Get
-                Return UnserializeObject(Of Messages)(DownloadWebpage("" & AccessToken, False))
+                Return UnserializeObject(Of Messages)(DownloadWebpage(My.Settings.GraphBaseAddress & "/me/conversations?access_token=" & AccessToken, False))
             End Get
         End Property
 
