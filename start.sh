@@ -4,6 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 export ALSA_CONFIG_PATH="$PWD/stubs/alsa/asound.conf"  # null sound device: My.Computer.Audio.Play completes without a sound card
+export PATH="$PWD/stubs/netstat:$PATH"  # Windows' netstat -b (024 Form1)
 for b in stubs/*/build.sh; do [ -f "$b" ] && bash "$b"; done
 dotnet build 000_QuavevoHost/src/QuavevoHost.vbproj -nologo -v q -clp:ErrorsOnly
 dotnet build stubs/graph-api/GraphApi.vbproj -nologo -v q -clp:ErrorsOnly

@@ -84,17 +84,19 @@ Public Class IxvevoTests
         End Using
     End Sub
 
-    ' 024-4: Form1, opened as an MDI child, shows what `netstat -b` writes (Linux's netstat has no -b: nothing).
+    ' 024-4: Form1, opened as an MDI child, lists this machine's connections (netstat -b: stubs/netstat), one made here too.
     <Fact>
-    Public Sub Form1ShowsNetstatOutput()
-        Dim netstat = Process.Start(New ProcessStartInfo("netstat", "-b") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-        Dim expected = netstat.StandardOutput.ReadToEnd()
-        netstat.WaitForExit()
-        Using main As New Form With {.IsMdiContainer = True}, f As New Global.Quavevo.BeldeVia.ixvevo.GUI.Forms.Form1 With {.MdiParent = main}
+    Public Sub Form1ListsOwnConnection()
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+        Using client As New Net.Sockets.TcpClient("127.0.0.1", port), accepted = listener.AcceptTcpClient(),
+              main As New Form With {.IsMdiContainer = True}, f As New Global.Quavevo.BeldeVia.ixvevo.GUI.Forms.Form1 With {.MdiParent = main}
             main.Show()
             f.Show()
-            Assert.Equal(expected, f.Controls.Find("RichTextBox1", True)(0).Text)
+            Assert.Contains("127.0.0.1:" & port & " ", f.Controls.Find("RichTextBox1", True)(0).Text)
         End Using
+        listener.Stop()
     End Sub
 
     ' 024-6: lo1 opens as a dialog and lists its 19 subsystems with N/A values.
