@@ -18,6 +18,7 @@ Public Class delphinariat_manager
         ' Validate pushes the focused control's pending text into its row, and EndEdit commits
         ' that row, so UpdateAll also saves the last edit.
         Me.Validate()
+        MonoBinding.WriteFocused(Me)
         Me.Ixlano_delphinariatsBindingSource.EndEdit()
         Me.TableAdapterManager.UpdateAll(Me.Delphinarait_manager_elvizo)
 
@@ -32,5 +33,13 @@ Public Class delphinariat_manager
         Me.DataGridView1.DataSource = Nothing
         Me.DataGridView1.DataSource = Me.HfsdelphinariatshfsdelphinariatMembersBindingSource
 
+    End Sub
+
+    Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
+        MonoBinding.WriteFocused(Me)
+    End Sub
+
+    Private Sub Ixlano_delphinariatsBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles Ixlano_delphinariatsBindingSource.ListChanged
+        MonoBinding.MoveToAdded(Me.Ixlano_delphinariatsBindingSource, e)
     End Sub
 End Class

@@ -4,6 +4,7 @@ Public Class dolphinariats
         ' Validate pushes the focused text box's value into the row first; without it the last
         ' edit is left out of the save.
         Me.Validate()
+        MonoBinding.WriteFocused(Me)
         Me.DelphinariatsBindingSource.EndEdit()
         ' Only the Delphinariats adapter is set, so only that table is written: inserts, then
         ' updates, then deletes.
@@ -30,5 +31,13 @@ Public Class dolphinariats
             edit_users_delphinariat.Show()
             edit_users_delphinariat.Focus()
         End If
+    End Sub
+
+    Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
+        MonoBinding.WriteFocused(Me)
+    End Sub
+
+    Private Sub DelphinariatsBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles DelphinariatsBindingSource.ListChanged
+        MonoBinding.MoveToAdded(Me.DelphinariatsBindingSource, e)
     End Sub
 End Class

@@ -40,7 +40,16 @@ Public Class edit_users_delphinariat
     ''' </summary>
     Private Sub MembersBindingNavigatorSaveItem_Click_2(ByVal sender As Object, ByVal e As System.EventArgs) Handles MembersBindingNavigatorSaveItem.Click
         Me.Validate()
+        MonoBinding.WriteFocused(Me)
         Me.MembersBindingSource.EndEdit()
         Me.TableAdapterManager.UpdateAll(Me.Dakota)
+    End Sub
+
+    Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
+        MonoBinding.WriteFocused(Me)
+    End Sub
+
+    Private Sub MembersBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles MembersBindingSource.ListChanged
+        MonoBinding.MoveToAdded(Me.MembersBindingSource, e)
     End Sub
 End Class

@@ -64,4 +64,17 @@ Public Class strafakten
             frm.Focus()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Mono's CurrencyManager keeps its position when its list is swapped for another: when the next person has fewer
+    ''' entries than the row a grid stands on, the grid then ends the edit of a row past the end of the new list
+    ''' (IndexOutOfRangeException "list position") and the person is not shown. Before the entry lists are swapped, their
+    ''' positions are put before the first row here (no public member sets -1); Windows sets the position itself.
+    ''' </summary>
+    Private Sub Gov_namesBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Gov_namesBindingSource.CurrentChanged
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        Dim position = GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        position.SetValue(Me.GovnamesgovtypesBindingSource.CurrencyManager, -1)
+        position.SetValue(Me.GovnamesgovstrafenBindingSource.CurrencyManager, -1)
+    End Sub
 End Class

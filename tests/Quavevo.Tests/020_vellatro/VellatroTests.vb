@@ -42,6 +42,33 @@ Public Class VellatroTests
         End Using
     End Sub
 
+    ' 020-1: the navigator's Add goes to the added row, and Add and Save keep the address still being typed.
+    <Fact>
+    Public Sub DolphinariatsAddTwiceKeepsFieldBeingTyped()
+        Dim ids = {Guid.NewGuid().ToString("N"), Guid.NewGuid().ToString("N")}
+        Using f As New dolphinariats
+            Dim nav = Navigator(f, "DelphinariatsBindingNavigator")
+            For Each id In ids
+                Click(nav, "BindingNavigatorAddNewItem")
+                For Each name In {"DelphinariatTextBox", "InternalIDTextBox", "DelphinariatAddressTextBox"}
+                    Dim box = CType(f.Controls.Find(name, True)(0), TextBox)
+                    f.ActiveControl = box
+                    box.Text = id
+                    box.Modified = True
+                Next
+            Next
+            Click(nav, "DelphinariatsBindingNavigatorSaveItem")
+        End Using
+        Dim stored As New dakota.DelphinariatsDataTable
+        Dim adapter As New dakotaTableAdapters.DelphinariatsTableAdapter
+        adapter.Fill(stored)
+        For Each id In ids
+            Assert.Equal(id, stored.FindByDelphinariatInternalID(id, id).DelphinariatAddress)
+            stored.FindByDelphinariatInternalID(id, id).Delete()
+        Next
+        adapter.Update(stored)
+    End Sub
+
     ' 020-2: edit_users_delphinariat shows the name it was given and saves a new member.
     <Fact>
     Public Sub MembersSaved()
