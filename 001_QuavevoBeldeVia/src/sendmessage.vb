@@ -15,9 +15,9 @@ Public Class sendmessage
         End SyncLock
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim message As New System.Net.Mail.MailMessage
+        Dim smtp As System.Net.Mail.SmtpClient = Nothing
         Try
-            Dim message As New System.Net.Mail.MailMessage
-            Dim smtp As System.Net.Mail.SmtpClient
             message.Body = RichTextBox1.Text
             message.Subject = TextBox1.Text
             ' No selection gives -1, which matches no case and keeps the default Normal priority.
@@ -50,6 +50,9 @@ Public Class sendmessage
             smtp.Send(message)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            If smtp IsNot Nothing Then smtp.Dispose()
+            message.Dispose()
         End Try
 
     End Sub
