@@ -13,7 +13,7 @@ Namespace Matrix
             If k = 12 Then Return dt.Month Mod 12
 
             Dim startOfYear As Date = New Date(dt.Year, 1, 1)
-            Dim day As Integer = CInt((dt - startOfYear).TotalDays) ' 0-based
+            Dim day As Integer = (dt - startOfYear).Days ' 0-based
 
             Return day Mod k
         End Function

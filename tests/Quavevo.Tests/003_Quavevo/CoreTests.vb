@@ -74,6 +74,8 @@ Public Class CoreTests
     Public Sub TreeOfLifeAndDecisionScores()
         Assert.True(TreeOfLifeHelpers.IsConnected(Sefirah.Keter, Sefirah.Chokhmah))
         Assert.False(TreeOfLifeHelpers.IsConnected(Sefirah.Keter, Sefirah.Malkuth))
+        ' 1 Feb is day 31 of the year also in the afternoon.
+        Assert.Equal(1, Global.Quavevo.Matrix.Cycles.Phase(New Date(2026, 2, 1, 18, 0, 0), 5))
 
         Dim dm As New DecisionMatrix
         dm.Criteria.Add(New Criterion With {.Name = "Preis", .Weight = 2})
