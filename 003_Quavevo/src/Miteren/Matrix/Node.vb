@@ -187,6 +187,7 @@ Public Class Node
             RewriteBinSeed()
 
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Public Event NodeChanged As NodeChangedEventHandler
