@@ -12,8 +12,6 @@ Namespace Ontology.SchemaOrg
         ''' </summary>
         Public Property NumberOfEmployees As QuantitativeValue
 
-        Public Property LegalName As String
-
         Public Property LegalForm As String
 
     End Class
