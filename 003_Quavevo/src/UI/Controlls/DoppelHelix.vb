@@ -135,6 +135,10 @@ Namespace UI.Controlls
                 If (p Mod 20 = 0) Then
                     g.DrawLine(pen3, x1, y1, x2, y2)
                 End If
+
+                pen1.Dispose()
+                pen2.Dispose()
+                pen3.Dispose()
             Next
         End Sub
 
