@@ -39,12 +39,13 @@ Public Class Verhaltensanalyse_NewEntry
                                                                 If Me.peergroup2.Text <> String.Empty Then
                                                                     If Me.peergroup3.Text <> String.Empty Then
                                                                         If Me.aproved_from.Text <> String.Empty Then
-                                                                            ' The result is set to OK before saving, so the
-                                                                            ' caller sees OK even if the save dialog is
+                                                                            ' The result is set to OK only after the file is
+                                                                            ' written. The form stays open if the save dialog is
                                                                             ' cancelled or the configuration check fails.
-                                                                            Me.DialogResult = System.Windows.Forms.DialogResult.OK
                                                                             ErstelleVerhanltensanalyse2E()
-                                                                            Me.Close()
+                                                                            If Me.DialogResult = System.Windows.Forms.DialogResult.OK Then
+                                                                                Me.Close()
+                                                                            End If
                                                                         Else
                                                                             FieldError("Abgenommen von")
                                                                         End If
@@ -136,6 +137,7 @@ Public Class Verhaltensanalyse_NewEntry
                 ' Passing False overwrites an existing file at the chosen path instead of
                 ' appending to it.
                 My.Computer.FileSystem.WriteAllText(Me.skFileSaver.FileName, SerializeObject(Of DataObjectVerhaltensanalyse2E)(da), False)
+                Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
             End If
 

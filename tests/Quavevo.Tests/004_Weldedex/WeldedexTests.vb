@@ -30,6 +30,7 @@ Public Class WeldedexTests
         Assert.Equal(17, json.Split(New String() {"Text"""}, StringSplitOptions.None).Length - 1)
         Assert.Contains("""AbgenommenVon"":""aproved_from Text""", json)
         Assert.Contains("""Bezugsgruppe3"":""peergroup3 Text""", json)
+        Assert.True(f.IsDisposed)
     End Sub
 
     <Fact>
@@ -39,6 +40,8 @@ Public Class WeldedexTests
         Assert.Equal({"2E DBT-Verhaltensanalyse"}, UiHelper.AnswerBoxes(AddressOf Field(Of Button)(f, "OK_Button").PerformClick))
         Field(Of TextBox)(f, "peergroup2").Text = "x"
         Assert.Equal({Quavevo.Valrebex.Public.ValrebexQuavevoApplicationName}, UiHelper.AnswerBoxes(AddressOf Field(Of Button)(f, "OK_Button").PerformClick))
+        ' Nothing was saved, so the entry stays open.
+        Assert.False(f.IsDisposed)
     End Sub
 
     <Fact>
