@@ -124,7 +124,7 @@ Public Class LorsariaMiningUI
     Private Sub NexUpdateCoundown_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NexUpdateCoundown.Tick
 
         ' Update the Timme 
-        If CurrentTinmeLeft > 0 Then
+        If CurrentTinmeLeft > 1000 Then
             ' Update Timmer Lef
             CurrentTinmeLeft -= 1000
         Else
@@ -135,7 +135,7 @@ Public Class LorsariaMiningUI
 
         SyncLock Me.UpdateLabel
             ' CurrentTinmeLeft is in milliseconds. With an interval of 5000 the label shows 5, 4,
-            ' 3, 2, 1, 0 and then 5 again.
+            ' 3, 2, 1 and then 5 again.
             Me.UpdateLabel.Text = String.Format("Nächstes Update: {0}", CStr(Math.Round(CurrentTinmeLeft / 1000)))
         End SyncLock
 
