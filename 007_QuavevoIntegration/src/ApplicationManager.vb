@@ -118,7 +118,13 @@ Public Class PluginController
             For Each Integration As String In My.Computer.FileSystem.GetFiles(MyController.RootDir & "Integration/generic/", FileIO.SearchOption.SearchAllSubDirectories, New String() {"*.dll"})
                 ' A failed load adds Nothing, so Plugins and PluginFound can carry Nothing
                 ' entries.
-                _Plugins.Add(Load(Integration))
+                Try
+                    _Plugins.Add(Load(Integration))
+                Catch ex As BadImageFormatException
+                    _Plugins.Add(Nothing)
+                Catch ex As IO.FileLoadException
+                    _Plugins.Add(Nothing)
+                End Try
             Next
         Catch
             MessageBox.Show("Die Ordner für die Integrations Plugins konnte nicht gefunden werden, die Bereitstellung der Integration wird abgebrochen. !", "Quavevo-20", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

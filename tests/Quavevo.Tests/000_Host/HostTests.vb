@@ -9,6 +9,9 @@ Public Class HostTests
         Dim generic As String = Path.Combine(dir, "Integration", "generic", "sample")
         Directory.CreateDirectory(generic)
         File.Copy(Path.Combine(dir, "SamplePlugin.dll"), Path.Combine(generic, "SamplePlugin.dll"), True)
+        ' A file that is no .NET library does not keep the plug-in beside it from loading.
+        Dim native As String = Path.Combine(dir, "Integration", "generic", "native.dll")
+        File.WriteAllText(native, "no library")
         Try
             Using main As New MainForm
                 Assert.Equal("basic", main.Controller.Value("dissplayIntegrationErrors"))
@@ -25,6 +28,7 @@ Public Class HostTests
             End Using
         Finally
             Directory.Delete(generic, True)
+            File.Delete(native)
         End Try
     End Sub
     <Fact>
