@@ -16,12 +16,13 @@ Public Class UploadImmage
     Protected WithEvents AccountController As Facebook.FacebookAccountInfo
 
     Public Sub Open()
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         Me.PictureBox1.LoadAsync(OpenFileDialog1.FileName)
     End Sub
 
     Public Sub Save()
         ' Needs InnerClient set first, otherwise AccountController is Nothing.
+        If Not System.IO.File.Exists(OpenFileDialog1.FileName) Then Return
         AccountController.PostImage(OpenFileDialog1.FileName, RichTextBox1.Text)
     End Sub
 
