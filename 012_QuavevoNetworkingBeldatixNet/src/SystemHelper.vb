@@ -29,7 +29,7 @@ Public Module SystemHelper
         Dim encrypter As New System.Text.UTF8Encoding
         Dim signature As Byte() = encrypter.GetBytes(ValrebexValue)
         Dim hashAlg As New System.Security.Cryptography.HMACSHA512(signature)
-        Return encrypter.GetString(hashAlg.ComputeHash(signature))
+        Return System.Convert.ToBase64String(hashAlg.ComputeHash(signature))
     End Function
 
     Public Function GetUniqe() As String
