@@ -1221,8 +1221,9 @@ Public Class Desktop
 		Public Overridable Overloads Sub CopyTo(ByVal array As System.Array, ByVal index As Integer) Implements ICollection.CopyTo
 			privColObj.CopyTo(array, index)
 			Dim nCtr As Integer
-			nCtr = 0
-			Do While (nCtr < array.Length)
+			Dim nEnd As Integer = (index + privColObj.Count)
+			nCtr = index
+			Do While (nCtr < nEnd)
 				array.SetValue(New Desktop(CType(array.GetValue(nCtr),ManagementObject)), nCtr)
 				nCtr = (nCtr + 1)
 			Loop
