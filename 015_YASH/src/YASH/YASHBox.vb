@@ -43,7 +43,7 @@ Public Class YASHBox
     ''' An nBar of 1 selects the vertical scroll bar.
     ''' </summary>
     Private Declare Function GetScrollPos Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal nBar As Integer) As Integer
-    Private Declare Function LockWindowUpdate Lib "user32" (ByVal hWnd As Long) As Long
+    Private Declare Function LockWindowUpdate Lib "user32" (ByVal hWnd As IntPtr) As Boolean
     Public Sub New()
 
         '    'Dieser Aufruf ist für den Windows Form-Designer erforderlich.
@@ -120,43 +120,46 @@ Public Class YASHBox
                 Me.RichTextBox1.Width = Me.Width
             End If
         End If
+        Dim Schrift As New Font("Courier New", Me.RichTextBox1.Font.Size - 2, FontStyle.Bold)
         If Me._CountAlign = LeftRightAlignment.Left Then
             For i As Double = 2 To Me.Height Step g.DpiX / 7.4 'Zählt aufwerts bis ende der Position
                 Z = Z + 1
                 If Z >= ZeilenZahl Then 'Oder die Letzte Zeile erreicht ist
-                    Exit Sub 'Keine Lust
+                    Exit For 'Keine Lust
                 End If
                 ' Labels are right-aligned by hand. With width 20, one digit starts at x = 9 and
                 ' two digits at x = 3. Three or more digits always start at x = 3.
                 If Z < 10 Then
                     ' The font is 2 points under the text font, so 8 for the default 10. The text
                     ' font must stay above 2 points, or Font rejects the size.
-                    g.DrawString(Z.ToString, New Font("Courier New", Me.RichTextBox1.Font.Size - 2, FontStyle.Bold), Me._CountFontColor, Me.AbstandBreite - 11, i)
+                    g.DrawString(Z.ToString, Schrift, Me._CountFontColor, Me.AbstandBreite - 11, i)
                 ElseIf Z < 100 Then 'Breite optimiert für die Zahlen rechts
 
-                    g.DrawString(Z.ToString, New Font("Courier New", Me.RichTextBox1.Font.Size - 2, FontStyle.Bold), Me._CountFontColor, Me.AbstandBreite - 17, i)
+                    g.DrawString(Z.ToString, Schrift, Me._CountFontColor, Me.AbstandBreite - 17, i)
                 Else
-                    g.DrawString(Z.ToString, New Font("Courier New", Me.RichTextBox1.Font.Size - 2, FontStyle.Bold), Me._CountFontColor, 3, i)
+                    g.DrawString(Z.ToString, Schrift, Me._CountFontColor, 3, i)
                 End If
             Next
         ElseIf Me._CountAlign = LeftRightAlignment.Right Then  'Das gleiche nochmal aber auf der anderen Seite
             For i As Double = 2 To Me.Height Step g.DpiX / 7.4 'Zählt aufwerts bis ende der Position
                 Z = Z + 1
                 If Z >= ZeilenZahl Then 'Keine Lust
-                    Exit Sub 'Oder die Letzte Zeile erreicht ist
+                    Exit For 'Oder die Letzte Zeile erreicht ist
                 End If
                 If Z < 10 Then
 
                     ' The right margin begins at the text box width, so the offsets are added to
                     ' it.
-                    g.DrawString(Z.ToString, New Font("Courier New", Me.RichTextBox1.Font.Size - 2, FontStyle.Bold), Me._CountFontColor, Me.RichTextBox1.Width + Me.AbstandBreite - 11, i)
+                    g.DrawString(Z.ToString, Schrift, Me._CountFontColor, Me.RichTextBox1.Width + Me.AbstandBreite - 11, i)
                 ElseIf Z < 100 Then
-                    g.DrawString(Z.ToString, New Font("Courier New", Me.RichTextBox1.Font.Size - 2, FontStyle.Bold), Me._CountFontColor, Me.RichTextBox1.Width + Me.AbstandBreite - 17, i)
+                    g.DrawString(Z.ToString, Schrift, Me._CountFontColor, Me.RichTextBox1.Width + Me.AbstandBreite - 17, i)
                 Else
-                    g.DrawString(Z.ToString, New Font("Courier New", Me.RichTextBox1.Font.Size - 2, FontStyle.Bold), Me._CountFontColor, Me.RichTextBox1.Width + 3, i)
+                    g.DrawString(Z.ToString, Schrift, Me._CountFontColor, Me.RichTextBox1.Width + 3, i)
                 End If
             Next
         End If
+        Schrift.Dispose()
+        g.Dispose()
     End Sub
     ''' <summary>
     ''' The text box is docked to the opposite side, and the margin is the strip it leaves free. The
@@ -171,13 +174,16 @@ Public Class YASHBox
             Dim Pinsel As New LinearGradientBrush(Rec, Me._CountForeColor, Me._CountBackColor, LinearGradientMode.Horizontal)
             g.FillRectangle(Pinsel, New Rectangle(0, 0, Me.Width - Me.RichTextBox1.Width, Me.Height))
             g.DrawRectangle(Pens.Gray, New Rectangle(0, 0, Me.Width - Me.RichTextBox1.Width, Me.Height))
+            Pinsel.Dispose()
         Else
             Me.RichTextBox1.Dock = DockStyle.Left
             Dim Rec As New Rectangle(Me.RichTextBox1.Width, 0, Me.Width - Me.RichTextBox1.Width, Me.Height)
             Dim Pinsel As New LinearGradientBrush(Rec, Me._CountBackColor, Me._CountForeColor, LinearGradientMode.Horizontal)
             g.FillRectangle(Pinsel, New Rectangle(Me.RichTextBox1.Width, 0, Me.Width - Me.RichTextBox1.Width, Me.Height))
             g.DrawRectangle(Pens.Gray, New Rectangle(Me.RichTextBox1.Width, 0, Me.Width - Me.RichTextBox1.Width, Me.Height))
+            Pinsel.Dispose()
         End If
+        g.Dispose()
     End Sub
 
     Private Sub RichTextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox1.KeyDown 'Return event für die Zahlen
@@ -246,7 +252,7 @@ Public Class YASHBox
                 ' The keyword must be followed by whitespace or a dot, so a keyword at the very
                 ' end of the text is coloured only once a space follows it. The surrounding space
                 ' or dot is coloured too.
-                Schluesselwort = "(\s|\.|)" & LCase(Keywords(i).ToString) & "(\s|\.)"
+                Schluesselwort = "(\s|\.|)" & Regex.Escape(LCase(Keywords(i).ToString)) & "(\s|\.)"
                 ' The text is lowercased before matching, so keywords match regardless of case.
                 Dim Treffercolection As Text.RegularExpressions.MatchCollection = Regex.Matches(LCase(Me.RichTextBox1.Text), Schluesselwort)
                 For Each treffer1 In Treffercolection
@@ -262,7 +268,7 @@ Public Class YASHBox
         End Try
         Try
             For i = 0 To UBound(KeyWords2)
-                Schluesselwort = "(\s|\.|)" & LCase(KeyWords2(i).ToString) & "(\s|\.)"
+                Schluesselwort = "(\s|\.|)" & Regex.Escape(LCase(KeyWords2(i).ToString)) & "(\s|\.)"
                 Dim Treffercolection As Text.RegularExpressions.MatchCollection = Regex.Matches(LCase(Me.RichTextBox1.Text), Schluesselwort)
                 For Each treffer1 In Treffercolection
                     Me.RichTextBox1.Select(treffer1.Index, treffer1.Length)
@@ -279,6 +285,7 @@ Public Class YASHBox
             ' Example: with DefineString "#define" and the text "#define max 5", the match is
             ' "#define max". Mid then gives " max" with its leading space, and every other " max"
             ' is coloured.
+            If String.IsNullOrEmpty(Defines) Then Exit Try
             Schluesselwort = LCase(Defines) & "\s\w+" 'Hier wird mit Regulaeren Exprission geschluesselwort definiert
             Treffercollection3 = Regex.Matches(LCase(Me.RichTextBox1.Text), Schluesselwort)
             For Each treffer1 In Treffercollection3
@@ -337,7 +344,7 @@ Public Class YASHBox
             For Each treffer1 In Treffercollection3
                 ' Moving the caret here makes GetFirstCharIndexOfCurrentLine report the line of
                 ' this comment mark.
-                RichTextBox1.Select(Anfang, 0)
+                RichTextBox1.Select(treffer1.Index, 0)
                 Anfang = RichTextBox1.Text.IndexOf(Comment, Anfang)
                 Anfang2 = Me.RichTextBox1.GetFirstCharIndexOfCurrentLine() 'Wenn ei zeilencommand <> 0 get nicht aber ist auch nicht wichtig hier
                 Zeilennummer = Me.RichTextBox1.GetLineFromCharIndex(Anfang2)
@@ -348,8 +355,11 @@ Public Class YASHBox
                 If Not Test.IndexOf(Comment) = 0 Then
                     Test = Test.Split(Comment)(1)
                 End If
+                ' A mark at the end of its line leaves an empty search text, which would match
+                ' everywhere.
+                If Test = "" Then Continue For
 
-                Dim Treffercollection2 As Text.RegularExpressions.MatchCollection = Regex.Matches(LCase(Me.RichTextBox1.Text), LCase(Test))
+                Dim Treffercollection2 As Text.RegularExpressions.MatchCollection = Regex.Matches(LCase(Me.RichTextBox1.Text), Regex.Escape(LCase(Test)))
                 For Each treffer2 In Treffercollection2
                     Len = Test.Length
                     If zeile.IndexOf(Comment) = 0 Then
@@ -360,7 +370,7 @@ Public Class YASHBox
                     ' Example: in "x = 1 'note", Test is "note" and Len is 4 + 1 + 1 = 6. The
                     ' selection starts one character before "note", so it covers the mark, "note"
                     ' and one more character.
-                    Me.RichTextBox1.Select(treffer2.Index - Comment.Length, Len)
+                    Me.RichTextBox1.Select(Math.Max(treffer2.Index - Comment.Length, 0), Len - Math.Max(Comment.Length - treffer2.Index, 0))
                     Me.RichTextBox1.SelectionColor = CommentColor
                     Me.RichTextBox1.Select(Position, 0)
                     Me.RichTextBox1.SelectionColor = Color.Black
@@ -372,11 +382,10 @@ Public Class YASHBox
         Catch ex As Exception
 
         End Try
-        ' A mark at the end of its line leaves an empty search text, whose matches throw above: the caret
-        ' goes back to where the user types in any case.
+        ' The caret goes back to where the user types in any case.
         Me.RichTextBox1.Select(Position, 0)
 
-        LockWindowUpdate(0)
+        LockWindowUpdate(IntPtr.Zero)
         changed = 0
 
     End Sub

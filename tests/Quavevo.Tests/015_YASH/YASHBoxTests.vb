@@ -24,6 +24,11 @@ Public Class YASHBoxTests
             Assert.Equal(Color.Aqua.ToArgb(), colourAt(8))
             Assert.Equal(Color.DarkRed.ToArgb(), colourAt(11))
             Assert.Equal(Color.Green.ToArgb(), colourAt(18))
+            ' A comment line at the very start and a second comment further down are both coloured.
+            box.Text = "'one" & vbLf & "b 'two"
+            Application.DoEvents()
+            Assert.Equal(Color.Green.ToArgb(), colourAt(0))
+            Assert.Equal(Color.Green.ToArgb(), colourAt(8))
         End Using
     End Sub
     ' A comment mark typed at the end of a line keeps the caret after it.
