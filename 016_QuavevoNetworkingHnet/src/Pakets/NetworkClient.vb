@@ -111,6 +111,7 @@ Public Class NetworkManager
             Stream1.Close()
 
         Catch
+            Throw
         End Try
 
     End Sub
