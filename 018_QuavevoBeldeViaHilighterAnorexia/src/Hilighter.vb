@@ -102,6 +102,7 @@ Public Class Hilighter
     Protected Sub Hilight(ByVal Value As String, ByVal Color As Color, ByVal BackColor As Color, ByVal Font As Font, ByVal Area As RichTextBox)
         ' Matching is a case-sensitive substring search, so "if" is also coloured inside "gift"
         ' and "lo" inside "local".
+        Dim Caret As Integer = Area.SelectionStart
         Dim Index As Integer = Area.Text.IndexOf(Value)
 
         While Index <> -1
@@ -117,10 +118,10 @@ Public Class Hilighter
             If True Then Index = Area.Text.IndexOf(Value, Index + 1)
         End While
         SyncLock Me
-            ' This leaves the caret at the end of the text with black, regular typing style, so
+            ' This puts the caret back where it was with black, regular typing style, so
             ' new input does not take on the last highlight. NormalFOnt is regular, while the
             ' designer font is bold.
-            Area.SelectionStart = Area.Text.Length
+            Area.Select(Caret, 0)
             Area.SelectionColor = Drawing.Color.Black
             Area.SelectionBackColor = Drawing.Color.White
             Area.SelectionFont = NormalFOnt

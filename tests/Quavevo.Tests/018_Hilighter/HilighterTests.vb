@@ -34,6 +34,10 @@ Public Class HilighterTests
             Assert.Equal(Color.Red.ToArgb(), colourAt(2))
             Assert.Equal(Color.Green.ToArgb(), colourAt(11))
             Assert.Equal(Color.Violet.ToArgb(), colourAt(14))
+            ' Typing in the middle keeps the caret there.
+            rtb.Select(1, 0)
+            rtb.SelectedText = "y"
+            Assert.Equal(2, rtb.SelectionStart)
         End Using
     End Sub
 
