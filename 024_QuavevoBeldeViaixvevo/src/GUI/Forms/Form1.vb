@@ -12,6 +12,7 @@ Public Class Form1
                 ' All output is read before waiting, so the child cannot block on a full pipe.
                 Dim ausgabe As String = Me.Process1.StandardOutput.ReadToEnd()
                 Me.Process1.WaitForExit()
+                Me.Process1.Close()
                 Me.RichTextBox1.AppendText(ausgabe)
             End SyncLock
             SyncLock Me
