@@ -51,6 +51,7 @@ Public Class Form2
 
         ' The copy is taken before Clear so the previous frame can be redrawn at x = -1, scrolling
         ' the trace one pixel left per tick.
+        If oldb IsNot Nothing Then oldb.Dispose()
         oldb = b.Clone
 
         g.Clear(Color.Black)
