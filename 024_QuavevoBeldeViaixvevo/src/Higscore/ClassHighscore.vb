@@ -75,8 +75,11 @@ Public Class ClassHighscore
         bf.Binder = New HighscoreBinder
         ' The list replaces the current one as stored; it is neither re-sorted nor trimmed to the
         ' cap.
-        HighScores = bf.Deserialize(fs)
-        fs.Close()
+        Try
+            HighScores = bf.Deserialize(fs)
+        Finally
+            fs.Close()
+        End Try
         RaiseEvent HighscoreListUpdated()
     End Sub
 
