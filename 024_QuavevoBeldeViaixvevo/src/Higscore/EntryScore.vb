@@ -16,9 +16,11 @@ Public Class EntryScore
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' TextBox1 holds the name and TextBox2 the score; the score text is converted to Integer
-        ' implicitly, and non-numeric text throws.
-        cs.AddItem(Me.TextBox1.Text, Me.TextBox2.Text)
+        ' TextBox1 holds the name and TextBox2 the score; the score text is parsed as Integer,
+        ' and non-numeric text is not added and stays in the boxes.
+        Dim score As Integer
+        If Not Integer.TryParse(Me.TextBox2.Text, score) Then Return
+        cs.AddItem(Me.TextBox1.Text, score)
 
         Me.TextBox1.Text = ""
         Me.TextBox2.Text = ""

@@ -14,6 +14,9 @@ Public Class IxvevoTests
             Using f As New EntryScore
                 f.Show()
                 CType(f.Controls.Find("TabControl1", True)(0), TabControl).SelectedIndex = 1
+                ' A score that is not a number adds nothing.
+                f.Controls.Find("TextBox2", True)(0).Text = "viel"
+                CType(f.Controls.Find("Button1", True)(0), Button).PerformClick()
                 For i = 1 To 11
                     f.Controls.Find("TextBox1", True)(0).Text = "p" & i
                     f.Controls.Find("TextBox2", True)(0).Text = (i * 7 Mod 12).ToString()
