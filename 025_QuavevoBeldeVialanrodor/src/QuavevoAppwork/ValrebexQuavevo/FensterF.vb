@@ -37,6 +37,7 @@ Public Class FensterF
     Public Sub aktualisieren()
         ' The bitmap is one pixel larger each way so a point at X = Width or Y = Height still
         ' fits. Points further out make SetPixel throw.
+        If _bitmap IsNot Nothing Then _bitmap.Dispose()
         _bitmap = New Bitmap(Width + 1, Height + 1)
         For i = 0 To zahler - 1
             _bitmap.SetPixel(pixel(i).X, pixel(i).Y, pixel(i).color)
