@@ -30,5 +30,10 @@ Public Class Aqua
     Private Sub Aqua_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
+
+    Private Sub Aqua_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        tm.Stop()
+        tm.Dispose()
+    End Sub
 End Class
 End Namespace
