@@ -1,7 +1,7 @@
 Namespace TrashCoode
 Public Class MyLambadaDemo
 
-    Public FreeLambada = Function(Name As String, Nachname As String) (Name Is "Maria" And Nachname Is "Quavevo")
+    Public FreeLambada = Function(Name As String, Nachname As String) (Name = "Maria" And Nachname = "Quavevo")
 
     Public exec_runLambafa = Function(Lambada As System.Delegate) Lambada
 
