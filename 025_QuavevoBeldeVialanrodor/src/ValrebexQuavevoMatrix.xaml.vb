@@ -37,6 +37,14 @@ Public Class ValrebexQuavevoMatrix
         _timer.Start()
     End Sub
 
+    Private Sub ValrebexQuavevoMatrix_Loaded(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles Me.Loaded
+        _timer.Start()
+    End Sub
+
+    Private Sub ValrebexQuavevoMatrix_Unloaded(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles Me.Unloaded
+        _timer.Stop()
+    End Sub
+
     Private Sub OnTick(ByVal sender As Object, ByVal e As EventArgs)
         ' Clearing and re-adding means each tick creates columns times trail length
         ' TextBlocks. For example, 72 columns times 10 gives 720.
