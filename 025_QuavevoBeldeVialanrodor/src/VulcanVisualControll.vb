@@ -87,12 +87,30 @@ Public Class VulcanVisualControll
             i = i + 20
         Loop While i <= 360
 
+        ' Join each pair to the next pair with two triangles facing outward.
+        For j As Integer = 0 To mesh.Positions.Count - 4 Step 2
+            mesh.TriangleIndices.Add(j)
+            mesh.TriangleIndices.Add(j + 1)
+            mesh.TriangleIndices.Add(j + 2)
+            mesh.TriangleIndices.Add(j + 1)
+            mesh.TriangleIndices.Add(j + 3)
+            mesh.TriangleIndices.Add(j + 2)
+        Next
+
     End Sub
 
-    ' Adds the center point of the "lava" disk to a mesh.
+    ' Adds the center point and a ring of points of the "lava" disk to a mesh, joined by triangles.
     Private Sub CreateLavaDisk(ByVal mesh As MeshGeometry3D)
         ' At height 7.8 the lava sits just below the rim at 8, inside the top ring of radius 1.5.
         mesh.Positions.Add(New Point3D(0, 7.8, 0))
+        For i As Integer = 0 To 360 Step 20
+            mesh.Positions.Add(New Point3D(Math.Cos(i * Math.PI / 180) * 1.5, 7.8, Math.Sin(i * Math.PI / 180) * 1.5))
+            If i > 0 Then
+                mesh.TriangleIndices.Add(0)
+                mesh.TriangleIndices.Add(mesh.Positions.Count - 1)
+                mesh.TriangleIndices.Add(mesh.Positions.Count - 2)
+            End If
+        Next
     End Sub
 
 End Class
