@@ -77,8 +77,9 @@ Public Class TorteVan_MG4E_Loader
     Protected Sub InitTorteVan()
         ' The whole file is read into xData before the timer starts, because every tick reads
         ' xData. A missing or unreadable path throws here, during Load, not in the constructor.
-        Dim xTexTStreamReader As StreamReader = New StreamReader(xFille)
-        xData = xTexTStreamReader.ReadToEnd()
+        Using xTexTStreamReader As StreamReader = New StreamReader(xFille)
+            xData = xTexTStreamReader.ReadToEnd()
+        End Using
         ' A running timer is not restarted. The file is still read again, and xValue keeps its
         ' value.
         If LorsariaTimerOnMelmetec.Enabled = False Then
