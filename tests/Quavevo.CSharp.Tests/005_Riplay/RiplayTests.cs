@@ -22,7 +22,7 @@ namespace Quavevo.CSharp.Tests
             Application.DoEvents();
         }
 
-        // 005-1: a line is answered from the wireframe syntaxor file; an unknown line gets the syntax error; #cls clears.
+        // A line is answered from the wireframe syntaxor file; an unknown line gets the syntax error; #cls clears.
         [Fact]
         public void ConsoleAnswersAndClears()
         {
@@ -41,7 +41,7 @@ namespace Quavevo.CSharp.Tests
             }
         }
 
-        // 005-1: a syntax with type 0 raises the engine's Aktion, which turns the console dark.
+        // A syntax with type 0 raises the engine's Aktion, which turns the console dark.
         [Fact]
         public void AktionZeroTurnsConsoleDark()
         {
@@ -55,7 +55,7 @@ namespace Quavevo.CSharp.Tests
             }
         }
 
-        // 005-2: "kill holovision" shows the status label and unlocks "aktive drill"; both go to the history.
+        // "kill holovision" shows the status label and unlocks "aktive drill"; both go to the history.
         [Fact]
         public void KillHolovisionUnlocksAktiveDrill()
         {
@@ -72,7 +72,7 @@ namespace Quavevo.CSharp.Tests
             }
         }
 
-        // 005-2: a path command writes its lines to the master and subvisor panes.
+        // A path command writes its lines to the master and subvisor panes.
         [Fact]
         public void PathCommandWritesOutput()
         {

@@ -30,7 +30,7 @@ namespace Quavevo.CSharp.Tests
             }
         }
 
-        // 008-1: a status button flips Lime/Red in mode G2/G1.
+        // A status button flips Lime/Red in mode G2/G1.
         [Fact]
         public void ButtonTogglesInModeG2G1()
         {
@@ -55,7 +55,7 @@ namespace Quavevo.CSharp.Tests
             }
         }
 
-        // 008-2: moving a slider shows its value times 14 in its label (TrackBar1 -> Label3).
+        // Moving a slider shows its value times 14 in its label (TrackBar1 -> Label3).
         [Fact]
         public void SliderShowsValueTimes14()
         {
@@ -68,7 +68,7 @@ namespace Quavevo.CSharp.Tests
             }
         }
 
-        // 008-2: a preset moves all three sliders and their labels.
+        // A preset moves all three sliders and their labels.
         [Fact]
         public void PresetSetsSlidersAndLabels()
         {
@@ -80,7 +80,7 @@ namespace Quavevo.CSharp.Tests
             }
         }
 
-        // 008-3: PushTrigger updates the button registered for the key, and only that one.
+        // PushTrigger updates the button registered for the key, and only that one.
         [Fact]
         public void PushTriggerUpdatesRegisteredButton()
         {
@@ -93,7 +93,7 @@ namespace Quavevo.CSharp.Tests
             }
         }
 
-        // 008-4: the Tranvier Network tab's ShapeContainer holds its five lines and paints them.
+        // The Tranvier Network tab's ShapeContainer holds its five lines and paints them.
         [Fact]
         public void TranvierNetworkTabDrawsItsLines()
         {

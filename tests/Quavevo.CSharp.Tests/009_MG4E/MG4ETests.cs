@@ -31,7 +31,7 @@ namespace Quavevo.CSharp.Tests
             return "00000x" + data.Count(c => chars.Contains(c));
         }
 
-        // 009-1: the built-in data is stepped through and every character is counted, the first one too.
+        // The built-in data is stepped through and every character is counted, the first one too.
         [Fact]
         public void CountsBuiltInData()
         {
@@ -48,7 +48,7 @@ namespace Quavevo.CSharp.Tests
             }
         }
 
-        // 009-2: a file is read once and stepped through to its end without error boxes.
+        // A file is read once and stepped through to its end without error boxes.
         [Fact]
         public void CountsFile()
         {

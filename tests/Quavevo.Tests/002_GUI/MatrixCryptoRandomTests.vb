@@ -1,7 +1,7 @@
 Imports Quavevo.GUI
 
 Public Class MatrixCryptoRandomTests
-    ' 002-1: the rain picks letters with Next(0, Length - 1), so both bounds must come out.
+    ' The rain picks letters with Next(0, Length - 1), so both bounds must come out.
     <Fact>
     Public Sub NextGivesEveryValueFromMinToMax()
         Dim random As New MatrixCryptoRandom

@@ -4,7 +4,7 @@ Imports Quavevo.Quavevo31Main.ROOT.CIMV2
 Public Class DesktopTests
     Private Shared ReadOnly Profile As String = Environment.MachineName & "\" & Environment.UserName
 
-    ' 013-1: GetInstances lists this machine's user profiles with their desktop settings.
+    ' GetInstances lists this machine's user profiles with their desktop settings.
     <Fact>
     Public Sub GetInstancesListsProfilesWithProperties()
         Dim mine = Desktop.GetInstances().Cast(Of Desktop)().Single(Function(d) d.Name = Profile)
@@ -14,7 +14,7 @@ Public Class DesktopTests
         Assert.True(mine.SystemProperties.PATH.EndsWith("Win32_Desktop.Name=""" & Profile & """"))
     End Sub
 
-    ' 013-1: a WHERE condition filters; a key name binds one instance.
+    ' A WHERE condition filters; a key name binds one instance.
     <Fact>
     Public Sub ConditionFiltersAndKeyNameBinds()
         Dim found = Desktop.GetInstances("Name = '" & Profile.Replace("\", "\\") & "'", {"Wallpaper"})
@@ -22,7 +22,7 @@ Public Class DesktopTests
         Assert.Equal(75UI, New Desktop(Profile).IconSpacing)
     End Sub
 
-    ' 013-2: a created instance is committed, found and deleted.
+    ' A created instance is committed, found and deleted.
     <Fact>
     Public Sub CreateCommitDelete()
         Dim d = Desktop.CreateInstance()

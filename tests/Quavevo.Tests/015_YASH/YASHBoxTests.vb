@@ -1,7 +1,7 @@
 Imports YASH
 
 Public Class YASHBoxTests
-    ' 015-1: the editor colours keywords, strings, numbers and comments as the text is set.
+    ' The editor colours keywords, strings, numbers and comments as the text is set.
     <Fact>
     Public Sub ColoursKeywordStringNumberAndComment()
         Using f As New Form, box As New YASHBox

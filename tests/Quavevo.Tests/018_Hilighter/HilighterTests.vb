@@ -19,7 +19,7 @@ Public Class HilighterTests
         Application.DoEvents()
     End Sub
 
-    ' 018-1: typed text is highlighted: keywords take their colour, other text stays black.
+    ' Typed text is highlighted: keywords take their colour, other text stays black.
     <Fact>
     Public Sub HighlightsKeywordsWhileTyping()
         Using f = Open()
@@ -41,7 +41,7 @@ Public Class HilighterTests
         End Using
     End Sub
 
-    ' 018-2: "#" opens the template list; Enter on an item appends its template and removes the "#".
+    ' "#" opens the template list; Enter on an item appends its template and removes the "#".
     <Fact>
     Public Sub HashOpensTemplateListAndEnterInsertsTemplate()
         Using f = Open()
@@ -60,7 +60,7 @@ Public Class HilighterTests
         End Using
     End Sub
 
-    ' 018-3: loading the form writes its marker line to the program's file log while the program runs.
+    ' Loading the form writes its marker line to the program's file log while the program runs.
     <Fact>
     Public Sub LoadWritesLogMarker()
         Using main As New Quavevo.Host.MainForm, log As New FileStream(LogWriter().FullLogFileName, FileMode.OpenOrCreate, FileAccess.Read, FileShare.ReadWrite)

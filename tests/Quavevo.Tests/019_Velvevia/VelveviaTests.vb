@@ -1,7 +1,7 @@
 Imports Quavevo.Velvevia.GALDARO
 
 Public Class VelveviaTests
-    ' 019-1: "Init and Connect Velvevia" starts the counter and disables the button.
+    ' "Init and Connect Velvevia" starts the counter and disables the button.
     <Fact>
     Public Sub InitAndConnectAdvancesCounter()
         Using f As New VelveviaMainApplication

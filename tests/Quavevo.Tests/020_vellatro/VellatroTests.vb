@@ -16,7 +16,7 @@ Public Class VellatroTests
         Return True
     End Function
 
-    ' 020-1: dolphinariats adds, edits and deletes a delphinarium; a quote in a value is stored as typed.
+    ' Dolphinariats adds, edits and deletes a delphinarium; a quote in a value is stored as typed.
     <Fact>
     Public Sub DolphinariatsInsertUpdateDelete()
         Dim id = Guid.NewGuid().ToString("N")
@@ -42,7 +42,7 @@ Public Class VellatroTests
         End Using
     End Sub
 
-    ' 020-1: the navigator's Add goes to the added row, and Add and Save keep the address still being typed.
+    ' The navigator's Add goes to the added row, and Add and Save keep the address still being typed.
     <Fact>
     Public Sub DolphinariatsAddTwiceKeepsFieldBeingTyped()
         Dim ids = {Guid.NewGuid().ToString("N"), Guid.NewGuid().ToString("N")}
@@ -69,7 +69,7 @@ Public Class VellatroTests
         adapter.Update(stored)
     End Sub
 
-    ' 020-2: edit_users_delphinariat shows the name it was given and saves a new member.
+    ' Edit_users_delphinariat shows the name it was given and saves a new member.
     <Fact>
     Public Sub MembersSaved()
         Dim id = Guid.NewGuid().ToString("N")
@@ -89,7 +89,7 @@ Public Class VellatroTests
         Assert.Equal(1, New dakotaTableAdapters.TableAdapterManager With {.MembersTableAdapter = New dakotaTableAdapters.MembersTableAdapter}.UpdateAll(ds))
     End Sub
 
-    ' 020-3: delphinariat_manager saves a new delphinarium with a new member; the member is stored under the parent's new ID.
+    ' Delphinariat_manager saves a new delphinarium with a new member; the member is stored under the parent's new ID.
     <Fact>
     Public Sub ManagerSavesParentWithChildRows()
         Dim name = Guid.NewGuid().ToString("N")
@@ -115,7 +115,7 @@ Public Class VellatroTests
         Assert.Equal(2, manager.UpdateAll(ds))
     End Sub
 
-    ' 020-5 and 020-4: dreal stores a person; strafakten shows it, saves an entry and a penalty for it, and deletes it.
+    ' Dreal stores a person; strafakten shows it, saves an entry and a penalty for it, and deletes it.
     <Fact>
     Public Sub DrealStoresPersonAndStrafaktenSavesRecords()
         Dim number = Guid.NewGuid().ToString("N")

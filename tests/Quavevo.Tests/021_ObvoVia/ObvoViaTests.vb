@@ -1,7 +1,7 @@
 Imports Quavevo.Office.ObvoVia
 
 Public Class ObvoViaTests
-    ' 021-1: the jhWebAdmin panel (WMI objects on pc01.example, LuisaBrix, data set) constructs and shows.
+    ' The jhWebAdmin panel (WMI objects on pc01.example, LuisaBrix, data set) constructs and shows.
     <Fact>
     Public Sub JhWebAdminOpens()
         Using f As New Form, panel As New jhWebAdmin

@@ -3,7 +3,7 @@ Imports Quavevo.BeldeVia.ixvevo.AnorexiaFilleSeracher.FilleSerachToolset
 Imports Quavevo.BeldeVia.ixvevo.Higscore
 
 Public Class IxvevoTests
-    ' 024-2: a first run starts empty, keeps the top 10 sorted and finds them again after closing.
+    ' A first run starts empty, keeps the top 10 sorted and finds them again after closing.
     <Fact>
     Public Sub EntryScoreKeepsTopTenAcrossRuns()
         Dim dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
@@ -43,7 +43,7 @@ Public Class IxvevoTests
         Assert.Throws(Of Exception)(Sub() Call New ClassHighscore(10).Load(Path.Combine(Path.GetTempPath(), "no-such-highscore.dat")))
     End Sub
 
-    ' 024-3: Dirlist finds files by extension in the folder and its subfolders.
+    ' Dirlist finds files by extension in the folder and its subfolders.
     <Fact>
     Public Sub DirlistFindsFilesByExtension()
         Dim dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
@@ -59,7 +59,7 @@ Public Class IxvevoTests
         End Try
     End Sub
 
-    ' 024-5: after Frontet the timer draws a frame: the newest point is red in the rightmost column.
+    ' After Frontet the timer draws a frame: the newest point is red in the rightmost column.
     <Fact>
     Public Sub Form2DrawsFrameAfterFrontet()
         Using f As New Global.Quavevo.BeldeVia.ixvevo.GUI.Forms.Form2
@@ -72,7 +72,7 @@ Public Class IxvevoTests
         End Using
     End Sub
 
-    ' 024-1: the editor, opened as an MDI child, colours a Velvevia keyword in its KeyColor.
+    ' The editor, opened as an MDI child, colours a Velvevia keyword in its KeyColor.
     <Fact>
     Public Sub SoldabexRensatroColoursKeyword()
         Using main As New Form With {.IsMdiContainer = True}, f As New SoldabexRensatro With {.MdiParent = main}
@@ -87,7 +87,7 @@ Public Class IxvevoTests
         End Using
     End Sub
 
-    ' 024-4: Form1, opened as an MDI child, lists this machine's connections (netstat -b: stubs/netstat), one made here too.
+    ' Form1, opened as an MDI child, lists this machine's connections (netstat -b: stubs/netstat), one made here too.
     <Fact>
     Public Sub Form1ListsOwnConnection()
         Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -102,7 +102,7 @@ Public Class IxvevoTests
         listener.Stop()
     End Sub
 
-    ' 024-6: lo1 opens as a dialog and lists its 19 subsystems with N/A values.
+    ' Lo1 opens as a dialog and lists its 19 subsystems with N/A values.
     <Fact>
     Public Sub Lo1ListsSubsystems()
         Dim rows As String() = Nothing

@@ -51,7 +51,7 @@ Public Class LanrodorTests
         End Try
     End Sub
 
-    ' 025-1: console commands switch the card's digital outputs (K8055 stand-in).
+    ' Console commands switch the card's digital outputs (K8055 stand-in).
     <Fact>
     Public Sub BoardCommandsSwitchTheOutputs()
         Using f As New Board
@@ -63,7 +63,7 @@ Public Class LanrodorTests
         End Using
     End Sub
 
-    ' 025-1: without quavevo.user.secure.chk in the configuration "aktive" arms nothing, whatever the password.
+    ' Without quavevo.user.secure.chk in the configuration "aktive" arms nothing, whatever the password.
     <Fact>
     Public Sub AktiveWithoutSecureValueDoesNothing()
         Using f As New Board
@@ -105,7 +105,7 @@ Public Class LanrodorTests
                     End Sub)
     End Sub
 
-    ' 025-2: the water window paints its FensterF from the start and washes it on its timer.
+    ' The water window paints its FensterF from the start and washes it on its timer.
     <Fact>
     Public Sub AquaShowsTheWaterEffect()
         Dim errors As New List(Of Exception)
@@ -132,7 +132,7 @@ Public Class LanrodorTests
         Assert.Equal(Color.Black.ToArgb(), water._bitmap.GetPixel(5, 5).ToArgb())
     End Sub
 
-    ' 025-3: exec_Run opens the update window inside the main window.
+    ' Exec_Run opens the update window inside the main window.
     <Fact>
     Public Sub UpdateOpensInsideItsContainForm()
         Using main As New Form With {.IsMdiContainer = True}
@@ -143,7 +143,7 @@ Public Class LanrodorTests
         End Using
     End Sub
 
-    ' 025-4: letters become two-digit codes joined by "-".
+    ' Letters become two-digit codes joined by "-".
     <Fact>
     Public Sub TranscoodeMapsAWord()
         Assert.Equal("26-01-29", New InvokeTranscoode().Transcoode("zaü"))

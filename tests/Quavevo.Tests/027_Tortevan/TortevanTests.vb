@@ -29,7 +29,7 @@ Public Class TortevanTests
         Return f
     End Function
 
-    ' 027-1: the file is stepped through, '@', 'r' and A/M/a/m are counted, the title comes from Quavevo.config.
+    ' The file is stepped through, '@', 'r' and A/M/a/m are counted, the title comes from Quavevo.config.
     <Fact>
     Public Sub StepsThroughFileWithCountersAndTitle()
         Using f = Run("@rMa@xE")
