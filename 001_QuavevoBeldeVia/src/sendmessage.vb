@@ -10,8 +10,7 @@ Public Class sendmessage
         SyncLock Me
             Dim f As New mail_settings
             f.MdiParent = MdiParent
-            Dim frm As mail_settings = f
-            frm.Show()
+            f.Show()
         End SyncLock
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

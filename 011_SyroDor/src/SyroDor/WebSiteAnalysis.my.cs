@@ -109,9 +109,7 @@ public class WebSiteAnalyss : Hbase
 
         catch (global::System.Xml.XmlException ex)
         {
-            ProjectData.SetProjectError((global::System.Exception)ex);
-            var XmlEx = ex;
-
+            ProjectData.SetProjectError(ex);
             // Splitting on carriage return alone leaves each following line's line feed attached,
             // so joining with no separator keeps every line break except the first one.
             var Array = Text.Split('\r');
@@ -119,7 +117,7 @@ public class WebSiteAnalyss : Hbase
             // the recursion ends.
             if (Array.Length < 2)
             {
-                Interaction.MsgBox(XmlEx.Message, MsgBoxStyle.OkOnly);
+                Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly);
                 ProjectData.ClearProjectError();
                 return default(WebSite);
             }
@@ -127,7 +125,7 @@ public class WebSiteAnalyss : Hbase
             // Blanking the first line and parsing again repeats until parsing succeeds or one
             // piece is left, each round dropping one more line.
             Array[0] = string.Empty;
-            var Result = Analyss(string.Join((string)null, Array), InputMode.Text);
+            var Result = Analyss(string.Join(null, Array), InputMode.Text);
             ProjectData.ClearProjectError();
             return Result;
         }
@@ -135,8 +133,7 @@ public class WebSiteAnalyss : Hbase
         catch (global::System.Exception ex1)
         {
             ProjectData.SetProjectError(ex1);
-            var Ex = ex1;
-            Interaction.MsgBox(Ex.Message, MsgBoxStyle.OkOnly);
+            Interaction.MsgBox(ex1.Message, MsgBoxStyle.OkOnly);
 
             ProjectData.ClearProjectError();
             return default(WebSite);

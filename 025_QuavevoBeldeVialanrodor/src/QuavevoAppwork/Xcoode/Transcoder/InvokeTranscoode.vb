@@ -77,20 +77,18 @@ Public Class InvokeTranscoode
         ' entry.
         For Each Dcode In Datastream
             Try
-                Dim DataValue As String = DataStreama
-                DataStreama = DataValue & Dcode
+                DataStreama = DataStreama & Dcode
             Catch ex As Exception
                 My.Application.Log.DefaultFileLogWriter.WriteLine(ex.Message, "QuavevoDecryptionAlgoritmus")
             End Try
         Next
-        Dim Decodee As String = DataStreama
         ' An exception here is only logged, so the method still returns instead of throwing.
         Try
-            Decodee = Decodee.Remove(Decodee.Length - 1, 1)
+            DataStreama = DataStreama.Remove(DataStreama.Length - 1, 1)
         Catch ex As Exception
             My.Application.Log.DefaultFileLogWriter.WriteLine(ex.Message, "QuavevoDecryptionAlgoritmus")
         End Try
-        Return Decodee
+        Return DataStreama
     End Function
 End Class
 End Namespace
