@@ -26,8 +26,8 @@ Public Module SystemHelper
 
     <System.Runtime.CompilerServices.Extension()>
     Public Function ComputeHash(ValrebexValue As String) As String
-        Dim encrypter As New System.Text.UTF8Encoding
-        Dim signature As Byte() = encrypter.GetBytes(ValrebexValue)
+        Dim encoding As New System.Text.UTF8Encoding
+        Dim signature As Byte() = encoding.GetBytes(ValrebexValue)
         Dim hashAlg As New System.Security.Cryptography.HMACSHA512(signature)
         Return System.Convert.ToBase64String(hashAlg.ComputeHash(signature))
     End Function
