@@ -44,14 +44,14 @@ Public Class WhitePageImage
     ''' <summary>
     ''' This is a typed view over the base byte list. Every get decodes the bytes into a new Image.
     ''' The setter stores the image in its own RawFormat, so the stored bytes keep the original
-    ''' encoding.
+    ''' encoding; an image made in memory has no encoder for its RawFormat and is stored as PNG.
     ''' </summary>
     Public Shadows Property Data As System.Drawing.Image
         Get
             Return ByteArrayToImage(MyBase.Data.ToArray)
         End Get
         Set(ByVal value As System.Drawing.Image)
-            MyBase.Data = ImageToByteArray(value, value.RawFormat).ToList
+            MyBase.Data = ImageToByteArray(value, If(value.RawFormat.Equals(System.Drawing.Imaging.ImageFormat.MemoryBmp), System.Drawing.Imaging.ImageFormat.Png, value.RawFormat)).ToList
         End Set
     End Property
 
@@ -62,9 +62,8 @@ Public Class WhitePageImage
         End Using
     End Function
     Protected Function ByteArrayToImage(ByVal data As Byte()) As Drawing.Image
-        Using ms As New IO.MemoryStream(data)
-            Return Drawing.Image.FromStream(ms)
-        End Using
+        ' The image reads from its stream for as long as it lives, so the stream is not disposed.
+        Return Drawing.Image.FromStream(New IO.MemoryStream(data))
     End Function
 
 End Class
