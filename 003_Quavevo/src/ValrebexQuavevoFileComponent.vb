@@ -74,8 +74,8 @@ Public Class ValrebexQuavevoFileComponent
             If _do Then
                 ' Disposing the container also disposes every page that was added to it.
                 components.Dispose()
-                File.Close()
-                File.Dispose()
+                File?.Close()
+                File?.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)

@@ -60,6 +60,8 @@ Public Class JhFileTests
         End Using
         Assert.Equal(saved, File.ReadAllBytes(other))
         File.Delete(path) : File.Delete(other)
+        ' A component that never held a file is disposed as well.
+        Call New ValrebexQuavevoFileComponent().Dispose()
     End Sub
 
     <Fact>
