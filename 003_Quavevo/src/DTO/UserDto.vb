@@ -102,8 +102,8 @@ Public Class QuavevoAPIDalrotecNodeProvider
     ''' <returns>Liste der Miteren Matrix Relationen inklusive der Dalrotec Nodes</returns>
     Public Function FetchConnections() As List(Of Miteren.Matrix.Edge) Implements Miteren.Matrix.IMatrixNodeProvider.FetchConnections
         ' An empty list counts as not loaded, so a failed GetEdges (which yields an empty list) is
-        ' retried on the next call. Any entry, including a PENDING placeholder, counts as loaded
-        ' and skips the server request.
+        ' retried on the next call. Any entry counts as loaded and skips the server request; a
+        ' PENDING placeholder is added only after this has run.
         If _CachedEdges IsNot Nothing AndAlso _CachedEdges.Count > 0 Then
             Return _CachedEdges
         End If
@@ -169,7 +169,7 @@ Public Class QuavevoAPIDalrotecNodeProvider
     Public Function FetchNodeById(id As String) As Miteren.Matrix.Node Implements Miteren.Matrix.IMatrixNodeProvider.FetchNodeById
         Try
             ' 1. Zuerst im RAM-Cache suchen (Priorität für Offline/Sortier-Phase)
-            Dim nodeFind = _CachedNodes.Find(Function(n) n.HallId.ToString.Equals(id, StringComparison.OrdinalIgnoreCase))
+            Dim nodeFind = FetchAllNodes().Find(Function(n) n.HallId.ToString.Equals(id, StringComparison.OrdinalIgnoreCase))
             If nodeFind IsNot Nothing Then Return nodeFind
 
             ' 2. Sekunden-Prio: Direkter API-Call falls nicht im Cache vorhanden
@@ -264,7 +264,7 @@ Public Class QuavevoAPIDalrotecNodeProvider
         _PendingConnectionChanges.Add(change)
 
         ' 3. Visualisierung aktualisieren (Edge für BurgerIcon/Pfeil)
-        _CachedEdges.Add(New Miteren.Matrix.Edge(NodeId, "PENDING", ConnectionType))
+        FetchConnections().Add(New Miteren.Matrix.Edge(NodeId, "PENDING", ConnectionType))
     End Sub
 
     Private Sub OnNodeChanged(sender As Object, e As Miteren.Matrix.NodeChangedEventArgs)
@@ -287,7 +287,7 @@ Public Class QuavevoAPIDalrotecNodeProvider
                 Dim PendingEdge As New Miteren.Matrix.Edge(e.HallId.ToString(), "PENDING", e.Connection.Type)
                 ' "PENDING" matches no node id. FetchConnectionsFrom still returns this edge for
                 ' its source node, and Commit does not remove it from the cache.
-                _CachedEdges.Add(PendingEdge)
+                FetchConnections().Add(PendingEdge)
             ' Application entries carry no ConnectionId. Only connection changes get one.
             Case Miteren.Matrix.NodeChangeType.ApplicationAdded
                 ' Anwendung vormerkne (In-Memory-Staging)

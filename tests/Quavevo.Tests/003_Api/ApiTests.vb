@@ -116,5 +116,10 @@ Public Class ApiTests
         Dim edge = manager.Edges.Single()
         Assert.Equal({"Node0", "Node1"}, {edge.FromId, edge.ToId}.Select(Function(id) manager.Nodes.Single(Function(n) n.Id = id).DisplayName))
         Assert.Equal(0.5, manager.GetAverageEnergy().AvgJ, 3)
+        ' Staging before anything was read leaves the server's nodes and edge in place.
+        Dim staged As New QuavevoAPIDalrotecNodeProvider(api)
+        staged.AddKhiraDalrotecConnection(halls(0).ToString(), "link", "p")
+        Assert.Equal(2, staged.FetchAllNodes().Count)
+        Assert.Equal({halls(1).ToString(), "PENDING"}, staged.FetchConnectionsFrom(halls(0).ToString()).Select(Function(e) e.ToId))
     End Sub
 End Class
