@@ -19,7 +19,7 @@ Public Class AlterTransactionPreOut
      Property addr As String
 
      <DataMember()> _
-     Property value As UInt32
+     Property value As UInt64
 
      <DataMember()> _
      Property n As Integer

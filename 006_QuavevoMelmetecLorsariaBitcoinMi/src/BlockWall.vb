@@ -49,7 +49,7 @@ End Class
     <DataMember()> Public Property n_tx_filtered As UInteger
     <DataMember()> Public Property total_received As String
     <DataMember()> Public Property total_sent As String
-    <DataMember()> Public Property final_balance As UInteger
+    <DataMember()> Public Property final_balance As ULong
 End Class
 
 <DataContract()> Public Class AlterBitcoinAddress
@@ -76,7 +76,7 @@ End Class
     <DataMember()> Public Property lock_time As Integer
     <DataMember()> Public Property result As String
     <DataMember()> Public Property size As UInteger
-    <DataMember()> Public Property balance As UInteger
+    <DataMember()> Public Property balance As ULong
     <DataMember()> Public Property double_spend As Boolean
     <DataMember()> Public Property time As UInteger
     <DataMember()> Public Property tx_index As String
