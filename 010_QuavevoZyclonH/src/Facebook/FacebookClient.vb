@@ -238,10 +238,12 @@ Public Class FacebookClient
     Protected AccessTokenDebugger As New Quavevo.ZyclonH.Facebook.Diagnostics.AccessTokenDebugger
     Sub Connect()
         Account = GetAccountInfo(AccountConnectionInfo, AccesToken)
+        Account.AccesToken = AccesToken
     End Sub
     Sub Connect(Account As String)
-        ' This uses the client's AccesToken for the requests; Account.AccesToken is not set here.
+        ' This uses the client's AccesToken for the requests and copies it onto Account.
         Me.Account = GetAccountInfo(Account)
+        Me.Account.AccesToken = AccesToken
     End Sub
     Sub Connect(Account As String, AccesToken As String)
         Me.Account = GetAccountInfo(Account, AccesToken)

@@ -33,6 +33,11 @@ Public Class ZyclonHTests
         Assert.Empty(account.Immages.data)
         Assert.Empty(account.Albums.data)
         Assert.StartsWith(server.BaseAddress & "/me/picture?", account.ImageInfo)
+        ' Connect() from the client's own account name and token posts with that token.
+        Dim client As New FacebookClient With {.AccesToken = "tok-anna", .AccountConnectionInfo = "me"}
+        client.Connect()
+        client.Account.PostText("second")
+        Assert.Equal(2, Connect().Account.Wall.data.Count)
     End Sub
 
     <Fact>
