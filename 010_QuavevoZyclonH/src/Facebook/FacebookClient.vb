@@ -237,8 +237,7 @@ Public Class FacebookClient
     Property AccountConnectionInfo As String
     Protected AccessTokenDebugger As New Quavevo.ZyclonH.Facebook.Diagnostics.AccessTokenDebugger
     Sub Connect()
-        Account = GetAccountInfo(AccountConnectionInfo, AccesToken)
-        Account.AccesToken = AccesToken
+        Connect(AccountConnectionInfo, AccesToken)
     End Sub
     Sub Connect(Account As String)
         ' This uses the client's AccesToken for the requests and copies it onto Account.
